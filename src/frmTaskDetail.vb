@@ -1,0 +1,208 @@
+''' <summary>
+''' Dialog that records the outcome of one shift task. The caller reads taskStatus, data,
+''' dataString, comment and cancelled after the dialog is hidden.
+''' </summary>
+Public Class frmTaskDetail
+    Private _taskIndex As Integer
+    Private _warning As Integer = -1
+    Private _title As String
+    Private _subtitle As String
+    Private _comment As String
+    Public Property comment() As String
+        Get
+            Return _comment
+        End Get
+        Set(ByVal value As String)
+            _comment = value
+        End Set
+    End Property
+
+    Private _data() As String
+    Public Property data() As String()
+        Get
+            Return _data
+        End Get
+        Set(ByVal value As String())
+            _data = value
+        End Set
+    End Property
+
+    Private _dataString As String
+    Public Property dataString() As String
+        Get
+            Return _dataString
+        End Get
+        Set(ByVal value As String)
+            _dataString = value
+        End Set
+    End Property
+
+    Private _taskDone As Boolean
+    Public Property taskDone() As Boolean
+        Get
+            Return _taskDone
+        End Get
+        Set(ByVal value As Boolean)
+            _taskDone = value
+        End Set
+    End Property
+
+    Public Enum taskStatus_enum
+        taskStatus_Unknown = -1
+        taskStatus_Done = 1
+        taskStatus_NoNeeded = 2
+        taskStatus_Problem = 3
+    End Enum
+    Private _taskStatus As taskStatus_enum = taskStatus_enum.taskStatus_Unknown
+    Public Property taskStatus() As taskStatus_enum
+        Get
+            Return _taskStatus
+        End Get
+        Set(ByVal value As taskStatus_enum)
+            _taskStatus = value
+        End Set
+    End Property
+
+    Private _cancelled As Boolean = False
+    Public Property cancelled As Boolean
+        Get
+            Return _cancelled
+        End Get
+        Set(value As Boolean)
+            _cancelled = value
+        End Set
+    End Property
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+    ''' <summary>
+    ''' newTaskType picks the settings tab and the shape of data. It must be 0 to 5; any other value
+    ''' leaves no tab shown.
+    ''' </summary>
+    Public Sub New(ByVal newTaskType As Integer, ByVal newTitel As String, ByVal newSubTitle As String)
+        Me.New()
+        _taskIndex = newTaskType
+        _title = newTitel
+        _subtitle = newSubTitle
+        setupFormForType()
+    End Sub
+
+    Private Sub setupFormForType()
+        lblTask.Text = _title
+        lblTaskDescription.Text = _subtitle
+        ' Removes every designer tab so that only the one for this task type is visible.
+        tabTaskSettings.Controls.Clear()
+        Select Case _taskIndex
+            Case 0
+                tabTaskSettings.Controls.Add(tabNormal)
+            Case 1
+                tabTaskSettings.Controls.Add(tabAvis)
+            Case 2
+                tabTaskSettings.Controls.Add(tabVerif)
+            Case 3
+                tabTaskSettings.Controls.Add(tabGrandeChaleur)
+            Case 4
+                tabTaskSettings.Controls.Add(tabEnvir)
+            Case 5
+                tabTaskSettings.Controls.Add(tabBulletin)
+        End Select
+    End Sub
+
+    Private Sub btnTaskDone_Click(sender As Object, e As EventArgs) Handles btnTaskDone.Click
+        Select Case _taskIndex
+            Case 0
+                ReDim data(0)
+                data(0) = "-1"
+            Case 1
+                ReDim data(0)
+                data(0) = "-1"
+                ' Green is checked by default, so this is normally "0". The levels map Green..Red
+                ' to "0".."3".
+                If radGreen.Checked Then data(0) = "0"
+                If radYellow.Checked Then data(0) = "1"
+                If radOrange.Checked Then data(0) = "2"
+                If radRed.Checked Then data(0) = "3"
+            Case 2
+                ' Six flags in a fixed order: TAF, LAF, Trend, Avis, meteoalarm, MeteoLux.
+                ReDim data(5)
+                data(0) = IIf(cbTAF.Checked, "1", "0")
+                data(1) = CInt(IIf(cbLAF.Checked, "1", "0"))
+                data(2) = CInt(IIf(cbTrend.Checked, "1", "0"))
+                data(3) = CInt(IIf(cbAvis.Checked, "1", "0"))
+                data(4) = CInt(IIf(cbMeteoAlarm.Checked, "1", "0"))
+                data(5) = CInt(IIf(cbMeteoLux.Checked, "1", "0"))
+            Case 3
+                ReDim data(0)
+                If radChaleurOui.Checked Then
+                    data(0) = "1"
+                Else
+                    data(0) = "0"
+                End If
+            Case 4
+                ReDim data(0)
+                If radEnvirOui.Checked Then
+                    data(0) = "1"
+                Else
+                    data(0) = "0"
+                End If
+            Case 5
+                ReDim data(0)
+                ' The reviewer's initials, at most three characters. They are stored as typed,
+                ' even if empty.
+                data(0) = tbBulletinReview.Text
+        End Select
+        ' OK stays disabled until one of these is checked, so a status is always set here.
+        If radTaskDone.Checked Then
+            taskStatus = taskStatus_enum.taskStatus_Done
+        ElseIf radTaskNotNeeded.Checked Then
+            taskStatus = taskStatus_enum.taskStatus_NoNeeded
+        ElseIf radTaskProblem.Checked Then
+            taskStatus = taskStatus_enum.taskStatus_Problem
+        End If
+        createDataString()
+        ' Hidden rather than closed, so the caller can still read the results from this instance.
+        Me.Hide()
+    End Sub
+
+    Private Sub createDataString()
+        ' Joins the entries with commas, for example {"1","0","1","0","0","1"} gives
+        ' "1,0,1,0,0,1".
+        dataString = data(0)
+        For index As Integer = 1 To data.GetUpperBound(0)
+            dataString = dataString & "," & data(index)
+        Next
+    End Sub
+
+    Private Sub tbTaskComment_TextChanged(sender As Object, e As EventArgs) Handles tbTaskComment.TextChanged
+        ' This is only updated on edits, so comment stays Nothing if the box is never touched.
+        comment = tbTaskComment.Text
+    End Sub
+
+    Private Sub btnTaskNotDone_Click(sender As Object, e As EventArgs) Handles btnTaskCancel.Click
+        ' Leaves data, dataString and taskStatus as they were (Unknown unless set before).
+        cancelled = True
+        Me.Hide()
+    End Sub
+
+    Private Sub radTasks_CheckedChanged(sender As Object, e As EventArgs) Handles radTaskDone.CheckedChanged, radTaskProblem.CheckedChanged, radTaskNotNeeded.CheckedChanged
+        btnTaskDone.Enabled = radTaskDone.Checked Or radTaskNotNeeded.Checked Or radTaskProblem.Checked
+    End Sub
+
+    Private Sub radVigilanceLevel_CheckedChanged(sender As Object, e As EventArgs) Handles radGreen.CheckedChanged, radOrange.CheckedChanged, radRed.CheckedChanged, radYellow.CheckedChanged
+        lblVigilanceGlobalCheckList.Visible = radYellow.Checked Or radOrange.Checked Or radRed.Checked
+    End Sub
+
+    Private Sub frmTaskDetail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+
+End Class
