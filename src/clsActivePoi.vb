@@ -181,14 +181,14 @@ Public Class clsActivePoi
     'ImageListLogo
     with(Me.imaLogo)
 			.ImageSize = New Size(62,62)
-			.Images.Add(Image.FromFile(Application.StartupPath & "\data\images\poi\ElroTix_62.bmp"))
-			.Images.Add(Image.FromFile(Application.StartupPath & "\data\images\poi\GarriTec_62.bmp"))
+			.Images.Add(Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "images", "poi", "ElroTix_62.bmp")))
+			.Images.Add(Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "images", "poi", "GarriTec_62.bmp")))
 		End With
 		'ImageListLogoMain
 	  with(Me.imaLogoMain)
 			.ImageSize = New Size(32,32)
-			.Images.Add(Image.FromFile(Application.StartupPath & "\data\images\poi\ElroTix_32.bmp"))
-			.Images.Add(Image.FromFile(Application.StartupPath & "\data\images\poi\GarriTec_32.bmp"))
+			.Images.Add(Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "images", "poi", "ElroTix_32.bmp")))
+			.Images.Add(Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "images", "poi", "GarriTec_32.bmp")))
     End With
 	  'ImageLogo
 	  with(Me.picLogo)

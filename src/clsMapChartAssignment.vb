@@ -49,6 +49,20 @@ Partial Public Class clsMapChartAssignment
     Dim pixelPerDegreeLatitude As Single
     Dim imageOffset As Size
 
+    ''' <summary>
+    ''' Sets the scale of the map area inside the borders and how the Zoom mode of picDisplay fits
+    ''' pictureSize into the box: scaled by the smaller of the two ratios and centred.
+    ''' </summary>
+    Private Sub displayMapOnPictureBox()
+        realMapPixelSize = New Size(map.pictureSize.Width - map.borderLeftPixels - map.borderRightPixels, map.pictureSize.Height - map.borderTopPixels - map.borderBottomPixels)
+        mapDegreeSize = New SizeF(map.mapRightLongitude - map.mapLeftLongitude, map.mapTopLatitude - map.mapBottomLatitude)
+        pixelPerDegreeLongitude = realMapPixelSize.Width / mapDegreeSize.Width
+        pixelPerDegreeLatitude = realMapPixelSize.Height / mapDegreeSize.Height
+        Dim box As Size = picDisplay.ClientSize
+        zoomRatio = Math.Min(box.Width / map.pictureSize.Width, box.Height / map.pictureSize.Height)
+        imageOffset = New Size(CInt((box.Width - map.pictureSize.Width * zoomRatio) / 2), CInt((box.Height - map.pictureSize.Height * zoomRatio) / 2))
+    End Sub
+
     ' Calculates the GPS-Coordinates from the relative coordinates as displayed on the relative cursorLocation label
     ' Make sure to account for the zoomratio on the picture
     Function getGPSCoordinates(ByVal cursorPoint As Point) As PointF

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' One scheduled task, read from and written back to a line of semicolon-separated fields.
 ''' </summary>
-Class clsTask
+Public Class clsTask
     Public Enum TaskTypeEnum
         taskType_Unknown = -1
         taskType_Normal = 0

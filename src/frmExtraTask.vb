@@ -20,12 +20,12 @@ Public Class frmExtraTask
     End Sub
 
     Private Sub btnExtraTaskOk_Click(sender As Object, e As EventArgs) Handles btnExtraTaskOk.Click
-        ' Only OK archives the task, stamped with the current time; Cancel just hides.
+        ' Only OK archives the task, stamped with the current time; Cancel just ends the dialog.
         addArchiveExtraTask(getTime(), myextraTasks(_eTIndex).code, Nothing, _agent)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -26,8 +26,8 @@ Public Class frmLogin
         Me.newPosition = oldPosition
 
         displayCurrentSettings()
-        ' Blocks until OK or log out hides the form; Hide ends the modal loop without disposing,
-        ' so the caller reads newLogin and newPosition after New returns.
+        ' Blocks until OK or log out sets DialogResult, which ends the modal loop without
+        ' disposing, so the caller reads newLogin and newPosition after New returns.
         ShowDialog()
 
     End Sub
@@ -45,11 +45,11 @@ Public Class frmLogin
     End Sub
 
 
-    ' click OK - values are returned to parent, and dialog is hidden
+    ' click OK - values are returned to parent, and dialog is ended
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         newLogin = cbAgents.Text
         checkPositionRadioButtons()
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     'logout
@@ -57,7 +57,7 @@ Public Class frmLogin
         newLogin = ""
         ' "*" shows every task.
         newPosition = "*"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub frmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -59,7 +59,7 @@ Public Class frmMain
     Private Sub btnMapManager_Click(sender As System.Object, e As System.EventArgs)
         displayMapManager()
     End Sub
-    Private Sub btnSettings_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSettings_Click(sender As System.Object, e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
         displaySettings()
     End Sub
     Private Sub btnSurface_Click(sender As System.Object, e As System.EventArgs)
@@ -141,6 +141,6 @@ Public Class frmMain
     Private Sub IMETWFMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IMETWFMToolStripMenuItem.Click
         ' The manual is resolved relative to the program folder and opened with the viewer
         ' associated with its file type.
-        System.Diagnostics.Process.Start(Application.StartupPath & "\docu\EVNOVEL-WFM.pdf")
+        System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "docu", "EVNOVEL-WFM.pdf"))
     End Sub
 End Class

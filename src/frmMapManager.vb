@@ -140,7 +140,7 @@ Public Class frmMapManager
             pBR = .getPixelCoordinates(New PointF(myCalibrations.Item(3).latitude, myCalibrations.Item(3).longitude))
         End With
 
-        e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(pTR.X, pBL.Y, pBR.X - pTR.X, pTL.Y - pBL.Y)) 'Rechteck: (XMin, Ymin, XMax - XMin, YMax - YMin)
+        e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(pTL.X, pTL.Y, pTR.X - pTL.X, pBL.Y - pTL.Y)) 'Rechteck: (XMin, Ymin, XMax - XMin, YMax - YMin)
 
     End Sub
 

@@ -93,6 +93,26 @@ Public Class frmSurface
     Private refreshingUnderLay As Boolean
     Private currentCursorPosition As Point
 
+    ''' <summary>
+    ''' The hovered POI is the shown marker whose centre lies within draw_poiRadius of the cursor,
+    ''' numbered from 1 as in the paint handler; -1 when there is none.
+    ''' </summary>
+    Private Sub picMapPoi_MouseMove(sender As Object, e As MouseEventArgs)
+        currentCursorPosition = e.Location
+        Dim overPoi As Integer = -1
+        If Not IsNothing(activePoi) And Not IsNothing(myPoiPic) Then
+            For i = 0 To activePoi.Count - 1
+                Dim pt As Point = myPoiPic.getPixelCoordinates(New PointF(activePoi(i).ref_Poi.latitude, activePoi(i).ref_Poi.longitude))
+                If activePoi(i).shown And (pt.X - currentCursorPosition.X) ^ 2 + (pt.Y - currentCursorPosition.Y) ^ 2 <= draw_poiRadius ^ 2 Then overPoi = i + 1
+            Next
+        End If
+        changeMouseOverPoi(overPoi)
+    End Sub
+
+    Private Sub picMapPoi_MouseLeave(sender As Object, e As EventArgs)
+        changeMouseOverPoi(-1)
+    End Sub
+
     Private Sub picMapPoi_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles picMapPoi.Paint
 
         If redrawingUnderLay Then Exit Sub
@@ -173,7 +193,7 @@ Public Class frmSurface
             If mouseOverPoi = i + 1 Then
                 Dim img2 = My.Resources.arrow
                 e.Graphics.DrawEllipse(myPen, New Rectangle(ptCoordsPOI.X - 16, ptCoordsPOI.Y - 16, 32, 32))
-                e.Graphics.DrawImage(img2, ptCoordsPOI.X - img2.Width, ptCoordsPOI.Y - img2.Height / 2, 127, 69)
+                e.Graphics.DrawImage(img2, ptCoordsPOI.X - img2.Width, ptCoordsPOI.Y - img2.Height \ 2, 127, 69)
             Else
 
                 e.Graphics.DrawImage(img, New Rectangle(ptCoordsPOI.X - 16, ptCoordsPOI.Y - 16, 32, 32))

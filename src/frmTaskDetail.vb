@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Dialog that records the outcome of one shift task. The caller reads taskStatus, data,
-''' dataString, comment and cancelled after the dialog is hidden.
+''' dataString, comment and cancelled after the dialog has ended.
 ''' </summary>
 Public Class frmTaskDetail
     Private _taskIndex As Integer
@@ -168,8 +168,9 @@ Public Class frmTaskDetail
             taskStatus = taskStatus_enum.taskStatus_Problem
         End If
         createDataString()
-        ' Hidden rather than closed, so the caller can still read the results from this instance.
-        Me.Hide()
+        ' DialogResult ends the dialog without disposing it, so the caller can still read the
+        ' results from this instance.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub createDataString()
@@ -189,7 +190,7 @@ Public Class frmTaskDetail
     Private Sub btnTaskNotDone_Click(sender As Object, e As EventArgs) Handles btnTaskCancel.Click
         ' Leaves data, dataString and taskStatus as they were (Unknown unless set before).
         cancelled = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub radTasks_CheckedChanged(sender As Object, e As EventArgs) Handles radTaskDone.CheckedChanged, radTaskProblem.CheckedChanged, radTaskNotNeeded.CheckedChanged

@@ -28,6 +28,17 @@ Module modConstants
         task_Status_ProblemRemoved = 10
     End Enum
 
+    Public Const TaskStatus_OK As Integer = task_status.task_Status_early
+    Public Const TaskStatus_WarningTime As Integer = task_status.task_Status_short
+    Public Const TaskStatus_Overdue As Integer = task_status.task_Status_overdue
+    Public Const TaskStatus_TooLate As Integer = task_status.task_Status_forgotten
+    Public Const TaskStatus_Done As Integer = task_status.task_Status_done
+    Public Const TaskStatus_NotNeeded As Integer = task_status.task_Status_notNeeded
+    Public Const TaskStatus_ProblemOccured As Integer = task_status.task_Status_Problem
+    Public Const TaskStatus_ArchivedDone As Integer = task_status.task_Status_doneRemoved
+    Public Const TaskStatus_ArchivedNotNeeded As Integer = task_status.task_Status_notNeededRemoved
+    Public Const TaskStatus_ArchivedProblemOccured As Integer = task_status.task_Status_ProblemRemoved
+
 
     ''' <summary>
     ''' Until this runs, the watermark font is Nothing and the other watermark fields are empty or

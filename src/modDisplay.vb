@@ -89,7 +89,7 @@ Module modDisplay
     ''' file.
     ''' </summary>
     Private Function makeDisplayFile(index As Integer, ByRef displayFileName As String) As Boolean
-        image_Underlay_FileName = settings.garbebexMapsInput & "\" & myMercatorMaps.maps(currentDisplayedUnderIndex).fileName
+        image_Underlay_FileName = settings.lucaMapsInput & "\" & myMercatorMaps.maps(currentDisplayedUnderIndex).fileName
         displayFileName = backup_Underlay_Folder & "\display" & IO.Path.GetExtension(myMercatorMaps.maps(currentDisplayedUnderIndex).fileName)
         Return doSafeFileCopying(image_Underlay_FileName, displayFileName, False)
     End Function

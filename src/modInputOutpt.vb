@@ -378,6 +378,7 @@ Module modInputOutpt
             Next
         End If
         Dim filename As String = getTaskArchiveFileName(inDate)
+        IO.Directory.CreateDirectory(getTaskArchiveFolder(inDate))
         My.Computer.FileSystem.WriteAllText(filename, lineToWrite + vbCrLf, True)
     End Sub
 
