@@ -140,13 +140,15 @@ Public Class clsTask
     End Function
 
     ''' <summary>
-    ''' The display line separates fields with "; ", and the dates are written as dd.MM.yyyy.
+    ''' The line has the 11 fields that readFromString reads, separated by "; ", and the dates are
+    ''' written as dd.MM.yyyy.
     ''' </summary>
     Private Function getOutputString() As String
         Dim outString As String, weekdayString As String
         outString = ""
 
         outString = outString & code & "; "
+        outString = outString & type & "; "
         outString = outString & position & "; "
 
         weekdayString = ""

@@ -179,14 +179,16 @@ Public Class frmTaskManager
 
                 .name = tbTaskDescription.Text
                 .code = tbCode.Text
+                ' The form has no type field: a changed task keeps its type, a new one is Normal.
+                .type = If(ignoreIndex = -1, clsTask.TaskTypeEnum.taskType_Normal, myTasks(ignoreIndex).type)
 
-                If clbWeekDays.GetItemChecked(0) Then .weekdays.Add(DayOfWeek.Monday)
-                If clbWeekDays.GetItemChecked(1) Then .weekdays.Add(DayOfWeek.Tuesday)
-                If clbWeekDays.GetItemChecked(2) Then .weekdays.Add(DayOfWeek.Wednesday)
-                If clbWeekDays.GetItemChecked(3) Then .weekdays.Add(DayOfWeek.Thursday)
-                If clbWeekDays.GetItemChecked(4) Then .weekdays.Add(DayOfWeek.Friday)
-                If clbWeekDays.GetItemChecked(5) Then .weekdays.Add(DayOfWeek.Saturday)
-                If clbWeekDays.GetItemChecked(6) Then .weekdays.Add(DayOfWeek.Sunday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(0) Then .weekdays.Add(DayOfWeek.Monday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(1) Then .weekdays.Add(DayOfWeek.Tuesday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(2) Then .weekdays.Add(DayOfWeek.Wednesday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(3) Then .weekdays.Add(DayOfWeek.Thursday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(4) Then .weekdays.Add(DayOfWeek.Friday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(5) Then .weekdays.Add(DayOfWeek.Saturday)
+                If radTaskEveryDay.Checked OrElse clbWeekDays.GetItemChecked(6) Then .weekdays.Add(DayOfWeek.Sunday)
 
                 ' isFormOK has already made sure one radio is checked, so "B" here means the
                 ' briefer was chosen.

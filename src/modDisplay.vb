@@ -391,7 +391,7 @@ Module modDisplay
         End If
 
         ' The task list is rebuilt for the current position whenever the login display changes.
-        createTaskListforDay(myTaskList, getTime(), 6, -1, position)
+        createTasks()
     End Sub
 
     Public Sub arrangeForms()
