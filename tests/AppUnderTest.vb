@@ -161,6 +161,18 @@ Public Module AppUnderTest
         End While
     End Sub
 
+    ''' <summary>
+    ''' Gives the program a new log in a new folder, for code that logs without a start; returns
+    ''' a reader of what it logged.
+    ''' </summary>
+    Public Function UseFreshLog() As Func(Of String)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "wfm-tests", Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        MyLog = New cls_LogAndError("Workflow Manager", folder, False)
+        Dim logFile As String = IO.Path.Combine(folder, "Workflow Manager.log")
+        Return Function() If(IO.File.Exists(logFile), IO.File.ReadAllText(logFile), "")
+    End Function
+
     Public Function ArchiveLines(day As Date) As String()
         Dim fileName As String = getTaskArchiveFileName(day)
         If Not IO.File.Exists(fileName) Then Return New String() {}
