@@ -12,7 +12,16 @@ Public Module AppUnderTest
     Private ReadOnly work As New BlockingCollection(Of Action)
     Private ReadOnly uiThread As Threading.Thread = startUiThread()
 
+    ' The fresh folders of earlier runs are removed once, when the tests start.
+    Private ReadOnly scratch As String = clearScratch()
+
     Public Root As String
+
+    Private Function clearScratch() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "wfm-tests")
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        Return folder
+    End Function
 
     Private Function startUiThread() As Threading.Thread
         Dim t As New Threading.Thread(Sub()
@@ -50,7 +59,7 @@ Public Module AppUnderTest
     ''' settings name the maps folder relative to it) and points the program's paths at it.
     ''' </summary>
     Public Sub UseFreshData()
-        Root = IO.Path.Combine(IO.Path.GetTempPath(), "wfm-tests", Guid.NewGuid().ToString("N"))
+        Root = IO.Path.Combine(scratch, Guid.NewGuid().ToString("N"))
         Dim shipped As String = IO.Path.Combine(Application.StartupPath, "data")
         For Each f In IO.Directory.GetFiles(shipped, "*", IO.SearchOption.AllDirectories)
             Dim target As String = IO.Path.Combine(Root, "data", f.Substring(shipped.Length + 1))
@@ -166,7 +175,7 @@ Public Module AppUnderTest
     ''' a reader of what it logged.
     ''' </summary>
     Public Function UseFreshLog() As Func(Of String)
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "wfm-tests", Guid.NewGuid().ToString("N"))
+        Dim folder As String = IO.Path.Combine(scratch, Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         MyLog = New cls_LogAndError("Workflow Manager", folder, False)
         Dim logFile As String = IO.Path.Combine(folder, "Workflow Manager.log")
