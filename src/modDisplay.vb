@@ -391,7 +391,7 @@ Module modDisplay
         End If
 
         ' The task list is rebuilt for the current position whenever the login display changes.
-        createTasks()
+        createTaskListforDay(myTaskList, getTime(), 6, -1, position)
     End Sub
 
     Public Sub arrangeForms()

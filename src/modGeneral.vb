@@ -155,6 +155,8 @@ Module modGeneral
         Dim mLogin As New frmLogin(loggedAgentStr, position)
         position = mLogin.newPosition
         loggedAgentStr = mLogin.newLogin
+        ' Emptied so that displayLogin rebuilds it with the new position's tasks only.
+        myTaskList.tasks.Clear()
         displayLogin()
     End Sub
 
