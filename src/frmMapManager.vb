@@ -145,7 +145,9 @@ Public Class frmMapManager
     End Sub
 
     Private Sub btnSaveMapData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveMapData.Click
-        _tempMap = getDataFromForm()
+        Dim formMap As clsMercatorMapLimitsList.clsMercatorMapLimits = getDataFromForm()
+        If IsNothing(formMap) Then Exit Sub
+        _tempMap = formMap
         ' The list box entry at the same index is renamed so the two lists stay aligned.
         _temp_MapList.maps(_sel_MapIndex) = New clsMercatorMapLimitsList.clsMercatorMapLimits(_tempMap)
         lbMaps.Items(_sel_MapIndex) = _tempMap.productName
@@ -174,7 +176,9 @@ Public Class frmMapManager
     End Sub
 
     Private Sub btnAddAsNewMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAsNewMap.Click
-        _tempMap = New clsMercatorMapLimitsList.clsMercatorMapLimits(getDataFromForm())
+        Dim formMap As clsMercatorMapLimitsList.clsMercatorMapLimits = getDataFromForm()
+        If IsNothing(formMap) Then Exit Sub
+        _tempMap = New clsMercatorMapLimitsList.clsMercatorMapLimits(formMap)
         ' Appended at the end of both lists, so their indexes still match.
         _temp_MapList.maps.Add(_tempMap)
         lbMaps.Items.Add(_tempMap.productName)

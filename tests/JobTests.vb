@@ -334,17 +334,34 @@ Public Class JobTests
         OnUi(Sub()
                  StartProgram(Tuesday0958)
                  Dim previewed As Boolean
+                 Dim messages As New List(Of String)
+                 Dim keptAfterBadData As New List(Of String)
                  Answer(Of frmMapManager)(Sub() My.Forms.frmMain.MapManagerToolStripMenuItem.PerformClick(),
                                           Sub(d)
                                               d.lbMaps.SelectedIndex = 0
                                               previewed = d.picPreview.Image IsNot Nothing
+                                              ' Bad data is refused, and the list and the fields stay as they were.
+                                              d.tbTopBorder.Text = "ten"
+                                              messages.Add(AnswerMessageBox(Sub() d.btnSaveMapData.PerformClick()))
+                                              keptAfterBadData.Add(d.tbTopBorder.Text)
+                                              d.btnClearFields.PerformClick()
+                                              messages.Add(AnswerMessageBox(Sub() d.btnAddAsNewMap.PerformClick()))
+                                              keptAfterBadData.AddRange(d.lbMaps.Items.Cast(Of String))
+                                              d.lbMaps.SelectedIndex = -1
+                                              d.lbMaps.SelectedIndex = 0
+                                              d.tbTopBorder.Text = "12"
+                                              d.btnSaveMapData.PerformClick()
                                               d.tbProductName.Text = "Second map"
                                               d.btnAddAsNewMap.PerformClick()
                                               d.btnSaveList.PerformClick()
                                               d.Close()
                                           End Sub)
                  Assert.True(previewed)
-                 Assert.Equal({"Sample map", "Second map"}, New clsMercatorMapLimitsList(mapsFile).maps.Select(Function(m) m.productName))
+                 Assert.Equal({"There are one or more error in the data", "There are one or more error in the data"}, messages)
+                 Assert.Equal({"ten", "Sample map"}, keptAfterBadData)
+                 Dim saved = New clsMercatorMapLimitsList(mapsFile).maps
+                 Assert.Equal({"Sample map", "Second map"}, saved.Select(Function(m) m.productName))
+                 Assert.Equal({12, 12}, saved.Select(Function(m) m.borderTopPixels))
                  Assert.Equal({"Sample map", "Second map"}, My.Forms.frmSurface.cbUnderLay.Items.Cast(Of String))
              End Sub)
     End Sub
