@@ -140,7 +140,12 @@ Public Class frmMain
 
     Private Sub IMETWFMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IMETWFMToolStripMenuItem.Click
         ' The manual is resolved relative to the program folder and opened with the viewer
-        ' associated with its file type.
-        System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "docu", "EVNOVEL-WFM.pdf"))
+        ' associated with its file type; on Unix (Mono) xdg-open finds that viewer.
+        Dim manual As String = IO.Path.Combine(Application.StartupPath, "docu", "EVNOVEL-WFM.pdf")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & manual & """")
+        Else
+            System.Diagnostics.Process.Start(manual)
+        End If
     End Sub
 End Class

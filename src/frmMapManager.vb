@@ -95,10 +95,10 @@ Public Class frmMapManager
     End Sub
 
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
-        _tempMap = getDataFromForm()
-        If Not IsNothing(_tempMap) Then
-            previewMap()
-        End If
+        Dim formMap As clsMercatorMapLimitsList.clsMercatorMapLimits = getDataFromForm()
+        If IsNothing(formMap) Then Exit Sub
+        _tempMap = formMap
+        previewMap()
     End Sub
 
     Private Sub previewMap()

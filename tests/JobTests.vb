@@ -340,8 +340,11 @@ Public Class JobTests
                                           Sub(d)
                                               d.lbMaps.SelectedIndex = 0
                                               previewed = d.picPreview.Image IsNot Nothing
-                                              ' Bad data is refused, and the list and the fields stay as they were.
+                                              ' Bad data is refused, and the list and the fields stay as they were;
+                                              ' a click on the picture still previews the last good map.
                                               d.tbTopBorder.Text = "ten"
+                                              messages.Add(AnswerMessageBox(Sub() d.btnPreview.PerformClick()))
+                                              RaiseClick(d.picPreview)
                                               messages.Add(AnswerMessageBox(Sub() d.btnSaveMapData.PerformClick()))
                                               keptAfterBadData.Add(d.tbTopBorder.Text)
                                               d.btnClearFields.PerformClick()
@@ -350,6 +353,8 @@ Public Class JobTests
                                               d.lbMaps.SelectedIndex = -1
                                               d.lbMaps.SelectedIndex = 0
                                               d.tbTopBorder.Text = "12"
+                                              d.btnPreview.PerformClick()
+                                              RaiseClick(d.picPreview)
                                               d.btnSaveMapData.PerformClick()
                                               d.tbProductName.Text = "Second map"
                                               d.btnAddAsNewMap.PerformClick()
@@ -357,7 +362,7 @@ Public Class JobTests
                                               d.Close()
                                           End Sub)
                  Assert.True(previewed)
-                 Assert.Equal({"There are one or more error in the data", "There are one or more error in the data"}, messages)
+                 Assert.Equal(Enumerable.Repeat("There are one or more error in the data", 3), messages)
                  Assert.Equal({"ten", "Sample map"}, keptAfterBadData)
                  Dim saved = New clsMercatorMapLimitsList(mapsFile).maps
                  Assert.Equal({"Sample map", "Second map"}, saved.Select(Function(m) m.productName))
@@ -408,5 +413,32 @@ Public Class JobTests
                  Assert.False(ProgramCloseFromInside)
                  main.Hide()
              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ManualMenuOpensTheShippedManualInTheViewer()
+        OnUi(Sub()
+                 UseFreshData()
+                 My.Forms.frmMain.IMETWFMToolStripMenuItem.PerformClick()
+             End Sub)
+        ' The viewer that xdg-open starts names the manual on its command line.
+        Dim manual As String = IO.Path.Combine(Application.StartupPath, "docu", "EVNOVEL-WFM.pdf")
+        Dim viewers As New List(Of Process)
+        Dim sw As Stopwatch = Stopwatch.StartNew()
+        While viewers.Count = 0 AndAlso sw.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(100)
+            For Each p In Process.GetProcesses()
+                Dim commandLine As String = ""
+                Try
+                    commandLine = IO.File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                Catch ex As IO.IOException
+                End Try
+                If commandLine.Contains(manual) AndAlso Not commandLine.Contains("xdg-open") Then viewers.Add(p)
+            Next
+        End While
+        For Each p In viewers
+            p.Kill()
+        Next
+        Assert.NotEmpty(viewers)
     End Sub
 End Class
