@@ -15,7 +15,7 @@ Public Class clsCity
         Try
             ' The expected input is "name;latitude;longitude", with latitude before longitude.
             ' Fewer than three fields or a value CDbl cannot parse throws, and the catch sets
-            ' hasError.
+            ' hasError; more than three fields set it too.
             Dim theSplit() As String = Split(inString, ";")
             If (theSplit.GetUpperBound(0) <> 2) Then Me.hasError = True
 
@@ -23,7 +23,7 @@ Public Class clsCity
             Me.latitude = CDbl(Trim(theSplit(1)))
             Me.longitude = CDbl(Trim(theSplit(2)))
 
-            Me.hasError = False
+            Me.hasError = (theSplit.GetUpperBound(0) <> 2)
         Catch ex As Exception
             Me.hasError = True
         End Try

@@ -160,13 +160,12 @@ Public Class clsMercatorMapLimitsList
             xmlOut.Formatting = Xml.Formatting.Indented
             xmlOut.Indentation = 4
 
-            ' The result of saveAsXMLnode is not checked here, so True is returned even if writing
-            ' the entries failed.
-            saveAsXMLnode(xmlOut)
+            ' The result of saveAsXMLnode is returned, so a failed write of the entries is reported.
+            Dim saved As Boolean = saveAsXMLnode(xmlOut)
 
             xmlOut.Close()
 
-            Return True
+            Return saved
         Catch ex As Exception
             MyLog.NewError("Function: clsmercatormaplimitslist.saveToXmlFile" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
             Return False
@@ -175,9 +174,11 @@ Public Class clsMercatorMapLimitsList
 
     Public Function isSameAs(ByVal anotherclass As clsMercatorMapLimitsList) As Boolean
 
-        ' Only the entry counts are compared, so two lists with the same number of entries count
-        ' as the same whatever their contents.
+        ' Maps must match in the same order.
         If Not maps.Count = anotherclass.maps.Count Then Return False
+        For i = 0 To maps.Count - 1
+            If Not maps(i).isSameAs(anotherclass.maps(i)) Then Return False
+        Next
 
         Return True
 
@@ -315,16 +316,17 @@ Public Class clsMercatorMapLimitsList
                         Case "borderrightpixels"
                             borderRightPixels = CInt(node.Attributes(i).InnerText)
                         Case "maptoplatitude"
-                            ' Any decimal point is replaced by a comma before CSng, which reads
-                            ' the text with the current culture's rules. The latitude and
-                            ' longitude values below are read the same way.
-                            mapTopLatitude = CSng(Replace(node.Attributes(i).InnerText, ".", ","))
+                            ' Any decimal point is replaced by a comma, and the text is read
+                            ' with the French rules whatever the machine's culture, so "50.5" and
+                            ' "50,5" both give 50.5. The latitude and longitude values below are
+                            ' read the same way.
+                            mapTopLatitude = Single.Parse(Replace(node.Attributes(i).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
                         Case "mapbottomlatitude"
-                            mapBottomLatitude = CSng(Replace(node.Attributes(i).InnerText, ".", ","))
+                            mapBottomLatitude = Single.Parse(Replace(node.Attributes(i).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
                         Case "mapleftlongitude"
-                            mapLeftLongitude = CSng(Replace(node.Attributes(i).InnerText, ".", ","))
+                            mapLeftLongitude = Single.Parse(Replace(node.Attributes(i).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
                         Case "maprightlongitude"
-                            mapRightLongitude = CSng(Replace(node.Attributes(i).InnerText, ".", ","))
+                            mapRightLongitude = Single.Parse(Replace(node.Attributes(i).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
                         Case Else
                             MyLog.NewError("clsmercatormaplimits.loadfromXMLnode: Invalid attribute name found:" & node.Attributes(i).Name)
                     End Select
@@ -376,6 +378,27 @@ Public Class clsMercatorMapLimitsList
                 MyLog.NewError("Function: clsmercatormaplimits.savetoXMLnode" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
                 Return False
             End Try
+        End Function
+
+        ''' <summary>
+        ''' Compares the data stored in the file; surface, pixelPerKm and hasError are left out.
+        ''' </summary>
+        Public Function isSameAs(ByVal anotherclass As clsMercatorMapLimits) As Boolean
+            If productName <> anotherclass.productName Then Return False
+            If productCode <> anotherclass.productCode Then Return False
+            If fileName <> anotherclass.fileName Then Return False
+            If remoteFileName <> anotherclass.remoteFileName Then Return False
+            If pictureSize <> anotherclass.pictureSize Then Return False
+            If borderTopPixels <> anotherclass.borderTopPixels Then Return False
+            If borderBottomPixels <> anotherclass.borderBottomPixels Then Return False
+            If borderLeftPixels <> anotherclass.borderLeftPixels Then Return False
+            If borderRightPixels <> anotherclass.borderRightPixels Then Return False
+            If mapTopLatitude <> anotherclass.mapTopLatitude Then Return False
+            If mapBottomLatitude <> anotherclass.mapBottomLatitude Then Return False
+            If mapLeftLongitude <> anotherclass.mapLeftLongitude Then Return False
+            If mapRightLongitude <> anotherclass.mapRightLongitude Then Return False
+
+            Return True
         End Function
 
         Public Sub setSurface(ByRef pb As PictureBox)

@@ -61,15 +61,15 @@ Public Class clsPoi
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
                     Case "name" : name = node.Attributes(A).InnerText
-                    ' Dots become commas before the implicit conversion to Single, which parses by
-                    ' the current culture; "48.5" is handed over as "48,5".
-                    Case "latitude" : latitude = Replace(node.Attributes(A).InnerText, ".", ",")
-                    Case "longitude" : longitude = Replace(node.Attributes(A).InnerText, ".", ",")
+                    ' Dots become commas, and the text is read with the French rules whatever the
+                    ' machine's culture; "48.5" is read as "48,5".
+                    Case "latitude" : latitude = Single.Parse(Replace(node.Attributes(A).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
+                    Case "longitude" : longitude = Single.Parse(Replace(node.Attributes(A).InnerText, ".", ","), New Globalization.CultureInfo("fr-FR"))
                     Case "provider" : provider = node.Attributes(A).InnerText
-                    ' Parsed by the current culture; files written by saveAsXMLnode hold
-                    ' "dd.MM.yyyy HH:mm".
-                    Case "startdate" : startDate = node.Attributes(A).InnerText
-                    Case "enddate" : endDate = node.Attributes(A).InnerText
+                    ' Read day first with the French rules whatever the machine's culture; files
+                    ' written by saveAsXMLnode hold "dd.MM.yyyy HH:mm".
+                    Case "startdate" : startDate = Date.Parse(node.Attributes(A).InnerText, New Globalization.CultureInfo("fr-FR"))
+                    Case "enddate" : endDate = Date.Parse(node.Attributes(A).InnerText, New Globalization.CultureInfo("fr-FR"))
                     Case "comment" : comment = node.Attributes(A).InnerText
 
                     ' Unknown attributes are only logged, and the load still counts as successful.

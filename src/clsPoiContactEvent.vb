@@ -34,8 +34,9 @@ Public Class clsPoiContactEvent
             Dim i, A As Integer
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
-                    ' Parsed by the current culture; saveAsXMLnode writes "dd.MM.yyyy HH:mm".
-                    Case "contactdate" : contactDate = node.Attributes(A).InnerText
+                    ' Read day first with the French rules whatever the machine's culture;
+                    ' saveAsXMLnode writes "dd.MM.yyyy HH:mm".
+                    Case "contactdate" : contactDate = Date.Parse(node.Attributes(A).InnerText, New Globalization.CultureInfo("fr-FR"))
                     Case "comment" : comment = node.Attributes(A).InnerText
 
                     Case Else : MyLog.NewError("clsPoiContactEvent.loadfromXMLnode: Invalid attribute name found:" & node.Attributes(A).Name)

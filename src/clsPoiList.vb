@@ -137,9 +137,9 @@ Public Class clsPoiList
             xmlWriter.WriteStartDocument(True)
             xmlWriter.Formatting = Xml.Formatting.Indented
             xmlWriter.Indentation = 4
-            saveAsXMLnode(xmlWriter)
+            Dim saved As Boolean = saveAsXMLnode(xmlWriter)
             xmlWriter.Close()
-            Return True
+            Return saved
         Catch ex As Exception
             MyLog.NewError("Function: clspoilist.saveToXmlFile" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
             Return False

@@ -59,13 +59,13 @@ Public Class clsTask
         name = anotherclass.name
         position = anotherclass.position
         code = anotherclass.code
-        ' The copy gets its own list of days, so adding or removing a day on it leaves the source
-        ' task unchanged.
+        ' The copy gets its own lists of days and times, so adding or removing one on it leaves the
+        ' source task unchanged.
         weekdays = New List(Of DayOfWeek)(anotherclass.weekdays)
         noDates = anotherclass.noDates
         dateStart = anotherclass.dateStart
         dateEnd = anotherclass.dateEnd
-        times = anotherclass.times
+        times = New List(Of String)(anotherclass.times)
         utc = anotherclass.utc
         minutes = anotherclass.minutes
         explications = anotherclass.explications

@@ -395,8 +395,9 @@ Public Class clsTaskReminder
     End Sub
 
     ''' <summary>
-    ''' Above one hour, seconds are dropped. For example, 3725 gives "1h 2m" and 7200 gives "2h ".
-    ''' Exactly 3600 falls to the second branch and gives "60m ". A value of 0 gives "".
+    ''' Above one hour, seconds are dropped. For example, 3725 gives "1h 2m", 3660 gives "1h 1m" and
+    ''' 7200 gives "2h ". Exactly 3600 falls to the second branch and gives "60m ", and 60 gives
+    ''' "1m ". A value of 0 gives "".
     ''' </summary>
     Private Function getSecondsDisplay(ByVal secondsLeft As Integer) As String
         Dim str As String = ""
@@ -406,12 +407,12 @@ Public Class clsTaskReminder
                     str = (secondsLeft \ 3600).ToString + "h "
                     secondsLeft = (secondsLeft Mod 3600)
                 End If
-                If secondsLeft > 60 Then
+                If secondsLeft >= 60 Then
                     str = str + (secondsLeft \ 60).ToString + "m"
                     secondsLeft = (secondsLeft Mod 60)
                 End If
             Case Else
-                If secondsLeft > 60 Then
+                If secondsLeft >= 60 Then
                     str = str + (secondsLeft \ 60).ToString + "m "
                     secondsLeft = (secondsLeft Mod 60)
                 End If
@@ -656,6 +657,7 @@ Public Class clsTaskReminder
             Call updatePanelVisualAppearance()
             Call updateRemainingTimeDisplay()
         End If
+        tasklist.Dispose()
 
     End Sub
 

@@ -126,10 +126,11 @@ Public Class clsTaskReminderList
 
             If minIndex <> j Then
 
-                ' Swapped entries are replaced by copies, each of which builds its own new panels.
-                theTempObject = New clsTaskReminder(tasks(minIndex))
-                tasks(minIndex) = New clsTaskReminder(tasks(j))
-                tasks(j) = New clsTaskReminder(theTempObject)
+                ' The entries themselves are swapped, so each keeps its panels and no copies are left
+                ' behind.
+                theTempObject = tasks(minIndex)
+                tasks(minIndex) = tasks(j)
+                tasks(j) = theTempObject
 
             End If
 

@@ -101,6 +101,7 @@ Public Class frmContactCall
             myPoiList.saveToXmlFile("")
 
             lbContactCall.SelectedIndex = -1
+            tbContactCallDescription.Text = ""
             index = -1
         End If
         Me.Hide()

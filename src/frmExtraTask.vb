@@ -26,6 +26,7 @@ Public Class frmExtraTask
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        cancelled = True
         Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

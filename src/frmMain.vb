@@ -118,8 +118,9 @@ Public Class frmMain
         frmSettings.ShowDialog()
     End Sub
     Private Sub displaySurface()
-        ' The index depends on checkDisplayNumber keeping the text within the AllScreens range.
-        surfaceScreenIndex = CInt(Me.tsmtbScreenNumber.Text)
+        ' checkDisplayNumber keeps a number within the AllScreens range; empty or other text
+        ' gives screen 0.
+        Integer.TryParse(Me.tsmtbScreenNumber.Text, surfaceScreenIndex)
         frmSurface.Bounds = System.Windows.Forms.Screen.AllScreens(surfaceScreenIndex).Bounds
         ' With Manual start position, Show keeps the Bounds set above instead of placing the form
         ' itself.

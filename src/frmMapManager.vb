@@ -5,7 +5,7 @@ Imports System.IO
 ''' </summary>
 Public Class frmMapManager
     Private _temp_MapList As clsMercatorMapLimitsList
-    Private _sel_MapIndex As Integer
+    Private _sel_MapIndex As Integer = -1
     Private _tempMap As clsMercatorMapLimitsList.clsMercatorMapLimits
     Private previewStream As FileStream
     Private _previewMap As clsMapChartAssignment
@@ -105,6 +105,9 @@ Public Class frmMapManager
         ' tbFileName holds only a name relative to lucaMapsInput, as btnBrowse_Click fills it.
         Dim mapName As String = settings.lucaMapsInput & "\" & tbFileName.Text
         If IO.File.Exists(mapName) Then
+            ' The previous map's stream and image are released before the next one is opened.
+            If previewStream IsNot Nothing Then previewStream.Dispose()
+            If _tempUnderMap IsNot Nothing Then _tempUnderMap.Dispose()
             previewStream = New FileStream(mapName, FileMode.Open, FileAccess.Read)   'Datei auslesen (readonly)
             ' An image from Image.FromStream needs its stream open for its whole life, so the
             ' stream is kept in a field.
@@ -145,6 +148,7 @@ Public Class frmMapManager
     End Sub
 
     Private Sub btnSaveMapData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveMapData.Click
+        If _sel_MapIndex = -1 Then MsgBox("No map selected") : Exit Sub
         Dim formMap As clsMercatorMapLimitsList.clsMercatorMapLimits = getDataFromForm()
         If IsNothing(formMap) Then Exit Sub
         _tempMap = formMap

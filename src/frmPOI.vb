@@ -183,24 +183,33 @@ Public Class frmPOI
         temp_selectedPoiContact = getContactDataFromForm()
         ' The button is enabled only while a contact is selected, so the index is not -1 here.
         temp_selectedPoiContacts(selectedPoiContactIndex) = New clsPoiContact(temp_selectedPoiContact)
+        lbPoiContacts.Items(selectedPoiContactIndex) = temp_selectedPoiContact.name
     End Sub
 
+    ''' <summary>
+    ''' A coordinate or hour that does not convert gives a message and Nothing.
+    ''' </summary>
     Private Function getPoiDataFromForm() As clsPoi
         Dim m_ret As New clsPoi
-        With m_ret
-            .name = tbName.Text
-            .latitude = tbLatitude.Text
-            .longitude = tbLongitude.Text
-            If radElroTix.Checked Then
-                .provider = "C"
-            Else
-                .provider = "M"
-            End If
-            .startDate = Strings.Format(datStart.Value, "dd.MM.yyyy") & " " & tbStartHour.Text
-            .endDate = Strings.Format(datEnd.Value, "dd.MM.yyyy") & " " & tbEndHour.Text
-            .comment = tbComment.Text
-            .contacts = temp_selectedPoiContacts
-        End With
+        Try
+            With m_ret
+                .name = tbName.Text
+                .latitude = tbLatitude.Text
+                .longitude = tbLongitude.Text
+                If radElroTix.Checked Then
+                    .provider = "C"
+                Else
+                    .provider = "M"
+                End If
+                .startDate = Strings.Format(datStart.Value, "dd.MM.yyyy") & " " & tbStartHour.Text
+                .endDate = Strings.Format(datEnd.Value, "dd.MM.yyyy") & " " & tbEndHour.Text
+                .comment = tbComment.Text
+                .contacts = temp_selectedPoiContacts
+            End With
+        Catch ex As Exception
+            MsgBox("There are one or more error in the data")
+            Return Nothing
+        End Try
         ' since references clsPoiContact are stored in poi, there are 
         ' no further parameters to transfer
 
@@ -226,6 +235,7 @@ Public Class frmPOI
         ' This function stores the data from the form as temporary values and changes the original data. 
         ' All further changes are then made to the referenced PoiContacts.
         temp_selectedPoi = getPoiDataFromForm()
+        If IsNothing(temp_selectedPoi) Then Exit Sub
         temp_Poi.poi(selectedPoiIndex) = New clsPoi(temp_selectedPoi)
         ' Refresh the shown name at the same index so the list box stays aligned with
         ' temp_Poi.poi.
@@ -238,6 +248,7 @@ Public Class frmPOI
         ' otherwise they are in trouble
         'the only thing created here is this new list temp_POI. With entries. Conacts only entries, nothing new 
         temp_selectedPoi = getPoiDataFromForm()
+        If IsNothing(temp_selectedPoi) Then Exit Sub
         temp_Poi.poi.Add(temp_selectedPoi)
         lbPOI.Items.Add(temp_selectedPoi.name)
         ' The added instance now sits in temp_Poi. A new object keeps further form edits away from
@@ -275,7 +286,8 @@ Public Class frmPOI
             temp_selectedPoiContacts = New List(Of clsPoiContact)
         End If
 
-        temp_selectedPoiContacts.Add(temp_selectedPoiContact)
+        ' A copy is stored, so data added for the next contact does not reach this one.
+        temp_selectedPoiContacts.Add(New clsPoiContact(temp_selectedPoiContact))
         lbPoiContacts.Items.Add(temp_selectedPoiContact.name)
     End Sub
 
@@ -325,6 +337,8 @@ Public Class frmPOI
         tbComment.Text = ""
 
         lbCities.SelectedIndex = -1
+        ' Clearing the POI selection also disables Change, which needs a selected POI.
+        lbPOI.SelectedIndex = -1
         selectedPoiIndex = -1
         selectedCityIndex = -1
         selectedPoiContactIndex = -1

@@ -95,13 +95,14 @@ Public Class frmScreenNotice
             Top = Screen.AllScreens(Me.screenIndex).Bounds.Top
         End If
 
-        ' The right and bottom checks run last, so they win when the window is larger than the
-        ' screen.
+        ' The right and bottom checks never move the window past the left or top edge, so a
+        ' window larger than the screen stays at its top left corner instead of moving back and
+        ' forth.
         If Left + Width > Screen.AllScreens(Me.screenIndex).Bounds.Left + Screen.AllScreens(Me.screenIndex).Bounds.Width Then
-            Left = Screen.AllScreens(Me.screenIndex).Bounds.Left + Screen.AllScreens(Me.screenIndex).Bounds.Width - Width
+            Left = Math.Max(Screen.AllScreens(Me.screenIndex).Bounds.Left, Screen.AllScreens(Me.screenIndex).Bounds.Left + Screen.AllScreens(Me.screenIndex).Bounds.Width - Width)
         End If
         If Top + Height > Screen.AllScreens(Me.screenIndex).Bounds.Top + Screen.AllScreens(Me.screenIndex).Bounds.Height Then
-            Top = Screen.AllScreens(Me.screenIndex).Bounds.Top + Screen.AllScreens(Me.screenIndex).Bounds.Height - Height
+            Top = Math.Max(Screen.AllScreens(Me.screenIndex).Bounds.Top, Screen.AllScreens(Me.screenIndex).Bounds.Top + Screen.AllScreens(Me.screenIndex).Bounds.Height - Height)
         End If
 
     End Sub

@@ -115,7 +115,8 @@ Public Class frmSurface
 
     Private Sub picMapPoi_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles picMapPoi.Paint
 
-        If redrawingUnderLay Then Exit Sub
+        ' activePoi is Nothing until the first POI list is displayed.
+        If redrawingUnderLay Or IsNothing(activePoi) Then Exit Sub
         Dim numberfont As New Font("Tahoma", 16, FontStyle.Bold)
         Dim radiusFont As New Font("Tahoma", 12)
 
@@ -299,8 +300,8 @@ proceed:
 
         Try
             ' Expects "DDDSS", the direction in degrees then the speed in knots, so "27005" gives
-            ' 270° and 5 KT. Input "0" sets the direction to 0, and the paint handler skips wind
-            ' drawing whenever the direction is 0.
+            ' 270° and 5 KT. Input "0", a bad value or Cancel clears the flow below, and the paint
+            ' handler skips wind drawing whenever the direction is 0.
             mapWind.Width = Int(Mid(strValue, 1, 3))
             mapWind.Height = Int(Mid(strValue, 4, 2))
 
@@ -316,6 +317,8 @@ proceed:
         End Try
 
         If found Then
+            ' No flow is drawn either, as the button says.
+            mapWind = New Size(0, 0)
             btnMapWind.Text = "General flow"
         Else
             ' The button shows, for example, "270°5KT".

@@ -230,6 +230,7 @@ Public Class frmTaskManager
 
 
     Private Sub btnChangeTaskSettings_Click(sender As System.Object, e As System.EventArgs) Handles btnChangeTaskSettings.Click
+        If selTaskIndex = -1 Then MsgBox("No task selected") : Exit Sub
         Dim tas As clsTask = getTaskFromForm(selTaskIndex)
         If tas.hasError = False Then
             myTasks(selTaskIndex) = New clsTask(tas)

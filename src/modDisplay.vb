@@ -151,7 +151,7 @@ Module modDisplay
     End Sub
 
     ''' <summary>
-    ''' Any exception is swallowed with no message, and redrawingUnderLay then stays True.
+    ''' An exception is logged, and redrawingUnderLay is cleared so the map is painted again.
     ''' </summary>
     Public Sub displayUnderImage(index As Integer)
         Try
@@ -188,6 +188,8 @@ Module modDisplay
             Exit Sub
 
         Catch ex As Exception
+            redrawingUnderLay = False
+            MyLog.NewError("Function: displayUnderImage" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
         End Try
     End Sub
 
@@ -485,7 +487,8 @@ Module modDisplay
     Public Sub blockOtherScreens()
         Dim newForm As Form
         blockingForm = New List(Of Form)
-        ' This is a shared setting, and each call doubles it again; nothing here restores it.
+        ' The notices of this call wait twice the shared setting, which is restored once they are
+        ' made, so later calls do not double it again.
         screenNoticeDisplayTime *= 2
         For screenCounter As Integer = 0 To Screen.AllScreens.Count - 1
             If screenCounter <> surfaceScreenIndex Then
@@ -496,6 +499,7 @@ Module modDisplay
 
             End If
         Next
+        screenNoticeDisplayTime \= 2
     End Sub
 
     Public Sub unblockOtherScreens()

@@ -49,8 +49,10 @@ Module modFunctions
         Dim boolFit As Boolean = False
         Do
             actFontSize += 1
-            Dim actSize As Size = TextRenderer.MeasureText(inString, New Font(inFont.Name, actFontSize, inFont.Style), inSize)
-            boolFit = (actSize.Width >= inSize.Width - 20) Or (actSize.Height >= inSize.Height - 10)
+            Using actFont As New Font(inFont.Name, actFontSize, inFont.Style)
+                Dim actSize As Size = TextRenderer.MeasureText(inString, actFont, inSize)
+                boolFit = (actSize.Width >= inSize.Width - 20) Or (actSize.Height >= inSize.Height - 10)
+            End Using
 
         Loop Until (boolFit) Or (actFontSize = 50)
 

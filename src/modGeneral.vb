@@ -202,9 +202,9 @@ Module modGeneral
         ' the next day gives 1, so the loop runs for i = 0 and 1.
         Dim NBofDays As Integer = DateDiff(DateInterval.Day, startDate.Date, endDate.Date)
         For i = 0 To NBofDays
-            ' The tag date follows inDate but taskDate follows startDate. They name different days
-            ' when inDate is before 01:00.
-            Dim myDate As Date = inDate.AddDays(i)
+            ' The tag date and taskDate both follow startDate, so they name the same day even when
+            ' inDate is before 01:00.
+            Dim myDate As Date = startDate.AddDays(i)
             Dim dateStr As String = myDate.ToString("dd_MM_yyyy")
             For a As Integer = 0 To myTasks.Count - 1
                 For b As Integer = 0 To myTasks(a).times.Count - 1
@@ -241,8 +241,8 @@ Module modGeneral
                                 dispMinutes = displaytimeOverride
                             End If
 
-                            ' The weekday is taken from the current time, not from taskTime.
-                            Dim notToday As Boolean = Not myTasks(a).weekdays.Contains(getTime.DayOfWeek)
+                            ' The weekday is taken from the task's own day, which may be tomorrow.
+                            Dim notToday As Boolean = Not myTasks(a).weekdays.Contains(taskDate.DayOfWeek)
                             Dim isTooLate As Boolean = timeBeforeEvent < -settings.taskLateDisplayMinutes
                             ' isTooEarly is True when the task is less than dispMinutes away,
                             ' which is the condition for showing it. With 30 minutes, a task 20

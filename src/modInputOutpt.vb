@@ -194,7 +194,7 @@ Module modInputOutpt
                 Dim tTime As Integer = CInt(Mid(substr, 3, 4))
                 ' On the last day of the month, an end day of 1 can only mean next month, so it
                 ' counts as valid. Any other day that is not today is dropped.
-                If isLastDayOfMonth(Date.Today) Then
+                If isLastDayOfMonth(UTCNow) Then
                     Select Case tDay
                         Case UTCNow.Day
                             ' A warning stays only if its end is still ahead of the current UTC
@@ -287,8 +287,10 @@ Module modInputOutpt
                         Dim stopTime As DateTime = DateTime.ParseExact(item(9), stringTimeFormat, New System.Globalization.CultureInfo("fr-FR"))
                         'evaluate event and write it into the array
 
-                        Dim todayHasEvent As Boolean = (startTime.Date = today) Or (stopTime.Date = today)
-                        Dim tomorrowHasEvent As Boolean = (startTime.Date = tomorrow) Or (stopTime.Date = tomorrow)
+                        ' A day has the event when the event starts on or before it and stops on or
+                        ' after it, so one that runs from yesterday to tomorrow covers today too.
+                        Dim todayHasEvent As Boolean = (startTime.Date <= today) And (stopTime.Date >= today)
+                        Dim tomorrowHasEvent As Boolean = (startTime.Date <= tomorrow) And (stopTime.Date >= tomorrow)
 
                         '1=yellow / 2=orange / 3=red
                         Dim level As Integer = getWarningLevel(item(5))

@@ -90,6 +90,19 @@ Public Class JobTests
 
                  createTaskListforDay(myTaskList, getTime(), 6, -1, "F")
                  Assert.Equal(1, myTaskList.tasks.Count)
+
+                 ' Just after midnight the window starts the day before: each task is tagged
+                 ' and checked against its own day.
+                 timeSet = CDate("17.12.2026 00:30:00")
+                 buildTaskList("F",
+                               "MID; 0; F; E; 00:45; L; 30; -; -; After midnight; x",
+                               "WED; 0; F; __X____; 23:50; L; 30; -; -; Wednesday evening; x")
+                 Assert.Equal({"16_12_2026_23:50_WED", "17_12_2026_00:45_MID"}, shownTags())
+                 ' Sorting moves the reminders themselves.
+                 Dim sorted = myTaskList.tasks.ToList()
+                 myTaskList.tasks.Reverse()
+                 myTaskList.sortTaskChronologically()
+                 Assert.Equal(sorted, myTaskList.tasks)
              End Sub)
     End Sub
 
@@ -141,6 +154,21 @@ Public Class JobTests
                  notice.btnGotIt.PerformClick()
                  Assert.True(notice.IsDisposed)
                  Assert.True(sw_Reminderwindow.IsRunning)
+
+                 ' Each block waits as long as the first one.
+                 screenNoticeDisplayTime = 4
+                 blockOtherScreens()
+                 unblockOtherScreens()
+                 Assert.Equal(4L, screenNoticeDisplayTime)
+
+                 ' A notice larger than its screen keeps its top left corner on the screen.
+                 Dim big As New frmScreenNotice(0, 0) With {.StartPosition = FormStartPosition.Manual}
+                 big.Show()
+                 big.Size = Screen.AllScreens(0).Bounds.Size + New Size(100, 100)
+                 big.Location = New Point(-50, -50)
+                 Pump(200)
+                 Assert.Equal(Screen.AllScreens(0).Bounds.Location, big.Location)
+                 big.Close()
              End Sub)
     End Sub
 
@@ -171,6 +199,13 @@ Public Class JobTests
                  timeOverrideStopwatch.Reset()
                  loggedAgentStr = "ALM"
                  Answer(Of frmExtraTask)(Sub() RaiseClick(My.Forms.frmMain.flpSpecialMain.Controls(0)), Sub(d) d.btnExtraTaskOk.PerformClick())
+                 Dim cancelled As Boolean
+                 Answer(Of frmExtraTask)(Sub() RaiseClick(My.Forms.frmMain.flpSpecialMain.Controls(1)),
+                                         Sub(d)
+                                             d.btnCancel.PerformClick()
+                                             cancelled = d.cancelled
+                                         End Sub)
+                 Assert.True(cancelled)
                  Assert.Equal({"E; 15_12_2026_09:58_SIG; 15.12.2026 09:58:50; ALM; "}, ArchiveLines(CDate(Tuesday0958)))
              End Sub)
     End Sub
@@ -207,6 +242,7 @@ Public Class JobTests
     Public Sub PoiManagerSavesAChangedPoiAndTheShownPoisAreRebuilt()
         OnUi(Sub()
                  StartProgram(Tuesday0958)
+                 Dim refused As String = Nothing
                  Answer(Of frmPOI)(Sub() My.Forms.frmMain.POIManagerToolStripMenuItem.PerformClick(),
                                    Sub(d)
                                        d.lbPOI.SelectedIndex = 1
@@ -214,9 +250,19 @@ Public Class JobTests
                                        d.btnChangePoiData.PerformClick()
                                        d.lbPOI.SelectedIndex = 2
                                        d.btnDeletePOI.PerformClick()
+                                       ' After Clear there is no POI to change, and a bad hour is refused.
+                                       d.lbPOI.SelectedIndex = 0
+                                       d.btnPoiClear.PerformClick()
+                                       d.tbName.Text = "Late show"
+                                       d.tbLatitude.Text = "49,5"
+                                       d.tbLongitude.Text = "6,1"
+                                       d.btnChangePoiData.PerformClick()
+                                       d.tbStartHour.Text = "25:00"
+                                       refused = AnswerMessageBox(Sub() d.btnPoiSaveAsNew.PerformClick())
                                        d.btnSaveList.PerformClick()
                                        d.Close()
                                    End Sub)
+                 Assert.Equal("There are one or more error in the data", refused)
                  Dim saved As New clsPoiList(poiFileName)
                  Assert.Equal({"Open air concert", "Cycling race"}, saved.poi.Select(Function(p) p.name))
                  Assert.Equal("Finish moved", saved.poi(1).comment)
@@ -266,6 +312,7 @@ Public Class JobTests
                  Dim dialog = Application.OpenForms.OfType(Of frmContactCall)().Single()
                  dialog.tbContactCallDescription.Text = "called back"
                  dialog.btnConfirmCall.PerformClick()
+                 Assert.Equal("", dialog.tbContactCallDescription.Text)
                  dialog.Close()
                  Dim events = New clsPoiList(poiFileName).poi(0).contacts(0).contactEvent
                  Assert.Equal({"Forecast sent", "called back"}, events.Select(Function(e) e.comment))
@@ -277,6 +324,8 @@ Public Class JobTests
     Public Sub SurfaceShowsTheMapWithMarkersThatHighlightUnderTheMouse()
         OnUi(Sub()
                  StartProgram(Tuesday0958)
+                 ' An empty screen number shows the surface on the first screen.
+                 My.Forms.frmMain.tsmtbScreenNumber.Text = ""
                  My.Forms.frmMain.ShowMainSurfaceToolStripMenuItem.PerformClick()
                  Dim surface = My.Forms.frmSurface
                  Pump(300)
@@ -290,6 +339,26 @@ Public Class JobTests
                  Assert.Equal(1, mouseOverPoi)
                  Raise(surface.picMapPoi, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, marker.X + 20, marker.Y, 0))
                  Assert.Equal(-1, mouseOverPoi)
+
+                 ' A bad general flow clears the flow that was drawn.
+                 Dim typeFlow = Sub(flow As String) Answer(Of Form)(Sub() surface.btnMapWind.PerformClick(),
+                                                                    Sub(box)
+                                                                        box.Controls.OfType(Of TextBox)().Single().Text = flow
+                                                                        box.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                                    End Sub, "Form")
+                 typeFlow("27005")
+                 Assert.Equal({"270°5KT", "{Width=270, Height=5}"}, {surface.btnMapWind.Text, surface.mapWind.ToString()})
+                 typeFlow("999xx")
+                 Assert.Equal({"General flow", "{Width=0, Height=0}"}, {surface.btnMapWind.Text, surface.mapWind.ToString()})
+
+                 ' A map that cannot be shown is logged and the map is painted again, also
+                 ' before any POI list exists.
+                 displayUnderImage(5)
+                 Assert.False(redrawingUnderLay)
+                 activePoi = Nothing
+                 Using g As Graphics = surface.picMapPoi.CreateGraphics()
+                     Raise(surface.picMapPoi, "OnPaint", New PaintEventArgs(g, surface.picMapPoi.ClientRectangle))
+                 End Using
 
                  surface.btnClose.PerformClick()
                  Assert.False(surface.Visible)
@@ -305,9 +374,10 @@ Public Class JobTests
                                       "north;south;id;time;location;level;type;validday;start;stop;region" & vbLf &
                                       "true;false;1;08:00;N;orange;wind;;2026-12-15 06:00;2026-12-15 18:00;N" & vbLf &
                                       "false;true;2;08:00;S;red;rain;;2026-12-16 06:00;2026-12-16 18:00;S" & vbLf &
-                                      "true;false;3;08:00;N;yellow;snow;;2026-12-17 06:00;2026-12-17 18:00;N" & vbLf)
+                                      "true;false;3;08:00;N;yellow;snow;;2026-12-17 06:00;2026-12-17 18:00;N" & vbLf &
+                                      "false;true;4;08:00;S;yellow;rain;;2026-12-14 06:00;2026-12-17 18:00;S" & vbLf)
                  checkAvisTrigger()
-                 Assert.Equal({2, 0, 0, 3}, currentAvis)
+                 Assert.Equal({2, 1, 0, 3}, currentAvis)
                  Assert.NotNull(My.Forms.frmSurface.picAvisTomorrowS.Image)
              End Sub)
     End Sub
@@ -338,6 +408,7 @@ Public Class JobTests
                  Dim keptAfterBadData As New List(Of String)
                  Answer(Of frmMapManager)(Sub() My.Forms.frmMain.MapManagerToolStripMenuItem.PerformClick(),
                                           Sub(d)
+                                              messages.Add(AnswerMessageBox(Sub() d.btnSaveMapData.PerformClick()))
                                               d.lbMaps.SelectedIndex = 0
                                               previewed = d.picPreview.Image IsNot Nothing
                                               ' Bad data is refused, and the list and the fields stay as they were;
@@ -362,7 +433,7 @@ Public Class JobTests
                                               d.Close()
                                           End Sub)
                  Assert.True(previewed)
-                 Assert.Equal(Enumerable.Repeat("There are one or more error in the data", 3), messages)
+                 Assert.Equal({"No map selected"}.Concat(Enumerable.Repeat("There are one or more error in the data", 3)), messages)
                  Assert.Equal({"ten", "Sample map"}, keptAfterBadData)
                  Dim saved = New clsMercatorMapLimitsList(mapsFile).maps
                  Assert.Equal({"Sample map", "Second map"}, saved.Select(Function(m) m.productName))

@@ -159,6 +159,26 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub PoiAndMapFilesReadTheSameUnderACultureWithADecimalPoint()
+        OnUi(Sub()
+                 UseFreshData()
+                 UseFreshLog()
+                 Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                 Try
+                     Dim map = New clsMercatorMapLimitsList(mapsFile).maps(0)
+                     Assert.Equal({50.5F, 49.0F, 5.0F, 7.0F}, {map.mapTopLatitude, map.mapBottomLatitude, map.mapLeftLongitude, map.mapRightLongitude})
+                     Dim poi = New clsPoiList(poiFileName).poi(0)
+                     Assert.Equal({49.61F, 6.13F}, {poi.latitude, poi.longitude})
+                     Assert.Equal(New Date(2026, 12, 1), poi.startDate)
+                     Assert.Equal(New Date(2026, 12, 14, 9, 30, 0), poi.contacts(0).contactEvent.Single().contactDate)
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                 End Try
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MapPixelsAndCoordinatesInvertEachOtherAndTheEdgesLandOnThePicture()
         OnUi(Sub()
                  ' 800 x 600 zoomed into 400 x 400: half size, 50 px free above and below.
@@ -198,14 +218,19 @@ Public Class RuleTests
                              change()
                              messages.Add(AnswerMessageBox(Sub() d.btnSaveAsNew.PerformClick()))
                          Next
-                         ' A changed task may keep its own code.
+                         ' Change needs a selected task; a changed task may keep its own code.
                          d.lbTasks.SelectedIndex = -1
+                         d.tbTaskDescription.Text = "Unselected"
+                         d.tbCode.Text = "NEW"
+                         d.tbTimes.Text = "07:00"
+                         d.radBrief.Checked = True
+                         messages.Add(AnswerMessageBox(Sub() d.btnChangeTaskSettings.PerformClick()))
                          d.lbTasks.SelectedIndex = 0
                          d.tbExplications.Text = "changed"
                          messages.Add(AnswerMessageBox(Sub() d.btnChangeTaskSettings.PerformClick()))
                          d.Close()
                      End Sub)
-                 Assert.Equal({"Missing name", "Missing code", "Code must be unique", "Times missing", "No position selected", ""}, messages)
+                 Assert.Equal({"Missing name", "Missing code", "Code must be unique", "Times missing", "No position selected", "No task selected", ""}, messages)
                  Assert.Equal(5, myTasks.Count)
                  Assert.Equal("changed", myTasks(0).explications)
              End Sub)
@@ -273,6 +298,10 @@ Public Class RuleTests
                                        d.tbContactDataAdd.Text = "+352 000 009"
                                        d.btnPoiContactAddData.PerformClick()
                                        d.btnPoiContactSaveAsNew.PerformClick()
+                                       ' Data typed for a next contact does not reach the saved one.
+                                       d.btnPoiContactsClearList.PerformClick()
+                                       d.tbContactDataAdd.Text = "+352 000 010"
+                                       d.btnPoiContactAddData.PerformClick()
                                        d.btnChangePoiData.PerformClick()
                                        d.btnSaveList.PerformClick()
                                        d.Close()
