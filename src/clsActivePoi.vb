@@ -423,10 +423,10 @@ Public Class clsActivePoi
 	  ' poiPanel get these handlers, and the compact row gets none.
 	  AddHandler Me.poiPanel.MouseEnter, AddressOf Me.handler_MouseEnter_General
 	  AddHandler Me.poiPanel.MouseLeave, AddressOf Me.handler_MouseLeave_General
-	  for each tslc as control in me.poiPanel.Controls
-		  AddHandler tslc.MouseEnter, AddressOf Me.handler_MouseEnter_General
-		  AddHandler tslc.MouseLeave, AddressOf Me.handler_MouseLeave_General
-	  Next tslc
+	  for each childControl as control in me.poiPanel.Controls
+		  AddHandler childControl.MouseEnter, AddressOf Me.handler_MouseEnter_General
+		  AddHandler childControl.MouseLeave, AddressOf Me.handler_MouseLeave_General
+	  Next childControl
 
       Me.parentObject.Controls.Add(Me.poiPanel)
       Me.parentObjectMain.Controls.Add(Me.poiPanelMain)
@@ -459,8 +459,8 @@ Public Class clsActivePoi
   End Sub
 	'ButtonContactCall
   Private Sub handler_btnContactCall_Click(sender As Object, e As System.EventArgs)
-    Dim tfl As New frmContactCall(Me.ref_Poi, Me.ref_Poi_Index)
-    tfl.displayForm()
+    Dim contactCallForm As New frmContactCall(Me.ref_Poi, Me.ref_Poi_Index)
+    contactCallForm.displayForm()
   End Sub
 
 	''' <summary>
@@ -468,7 +468,7 @@ Public Class clsActivePoi
 	''' to 0..80 km. Any other mouse button changes nothing but still redraws.
 	''' </summary>
 	Private Sub handler_btnRadius_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-		Dim thu As Button = DirectCast(sender, Button)
+		Dim clickedButton As Button = DirectCast(sender, Button)
 
 		If (e.Button = System.Windows.Forms.MouseButtons.Left) Then
 			Me.draw_radiusKm += modGeneral.settings.displayPoiRadiusStepKm
@@ -484,12 +484,12 @@ Public Class clsActivePoi
 			Me.draw_radiusKm = 0
 		End If
 
-		thu.Text = Me.draw_radiusKm & " km"
+		clickedButton.Text = Me.draw_radiusKm & " km"
 
 		Me.draw_Object.Invalidate()
 	End Sub
 	Private Sub handler_btnTime_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-		Dim thu As Button = DirectCast(sender, Button)
+		Dim clickedButton As Button = DirectCast(sender, Button)
 
 	  ' The time changes in 30 minute steps and is clamped to 0..360, which gives at most 12
 	  ' steps.
@@ -507,7 +507,7 @@ Public Class clsActivePoi
 				Me.draw_TimeMin = 0
 		End If
 
-		thu.Text = Me.draw_TimeMin & " min"
+		clickedButton.Text = Me.draw_TimeMin & " min"
 
 	  Me.draw_Object.Invalidate()
 	End Sub

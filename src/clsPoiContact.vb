@@ -69,10 +69,10 @@ Public Class clsPoiContact
                         For Each item2 In item.ChildNodes
                             Select Case item2.Name
                                 Case "contactevent"
-                                    Dim item3a As New clsPoiContactEvent(item2)
+                                    Dim newEvent As New clsPoiContactEvent(item2)
                                     ' An event that fails to load is dropped, and the contact is
                                     ' kept.
-                                    If Not item3a.hasError Then contactEvent.Add(item3a)
+                                    If Not newEvent.hasError Then contactEvent.Add(newEvent)
                                 Case Else : MyLog.NewError("clspoicontact.loadfromXMLnode(2): Invalid child node name found:" & item2.Name)
                             End Select
                         Next

@@ -59,10 +59,10 @@ Public Class clsPoiList
             For Each item In node.ChildNodes
                 Select Case item.Name
                     Case "poi"
-                        Dim item2 As New clsPoi(item)
+                        Dim newPoi As New clsPoi(item)
                         ' A poi that fails to load is dropped, and the rest of the list is kept.
-                        If Not item2.hasError Then
-                            poi.Add(item2)
+                        If Not newPoi.hasError Then
+                            poi.Add(newPoi)
                         End If
                     Case Else : MyLog.NewError("clspoilist.loadfromXMLnode: Invalid child node name found:" & item.Name)
                 End Select

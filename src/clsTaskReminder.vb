@@ -601,12 +601,12 @@ Public Class clsTaskReminder
 
         If listIndex = -1 Then Exit Sub
 
-        Dim strTimedone = Format(listIndex, "000")
+        Dim indexString = Format(listIndex, "000")
 
-        Dim lbl As Label = flpPanel.Controls.Item("lblTimeLeft_" + strTimedone)
+        Dim lbl As Label = flpPanel.Controls.Item("lblTimeLeft_" + indexString)
         lbl.Text = timeleftDisplay
 
-        Dim lblMain As Label = flpPanelMain.Controls.Item("lblTimeLeftMain_" + strTimedone)
+        Dim lblMain As Label = flpPanelMain.Controls.Item("lblTimeLeftMain_" + indexString)
         lblMain.Text = timeleftDisplay
 
         flpPanel.BackColor = backcolor
@@ -627,11 +627,11 @@ Public Class clsTaskReminder
             Exit Sub
         End If
 
-        Dim tasklist As New frmTaskDetail(type, title, subtitle)
-        tasklist.ShowDialog()
+        Dim taskDetail As New frmTaskDetail(type, title, subtitle)
+        taskDetail.ShowDialog()
 
-        If tasklist.cancelled = False Then
-            Select Case tasklist.taskStatus
+        If taskDetail.cancelled = False Then
+            Select Case taskDetail.taskStatus
                 Case frmTaskDetail.taskStatus_enum.taskStatus_Done
                     status = TaskStatus_Done
                 Case frmTaskDetail.taskStatus_enum.taskStatus_NoNeeded
@@ -648,8 +648,8 @@ Public Class clsTaskReminder
                 MyLog.NewEvent("Sub handler_Task_Click(,): Task (" + title + ") status was set from " + taskStatusStr(oldvalue) + " to " + taskStatusStr(status))
             End If
 
-            comment = tasklist.comment
-            dataString = tasklist.dataString
+            comment = taskDetail.comment
+            dataString = taskDetail.dataString
             ' This starts the taskDoneRemainingSeconds period, after which updateTimeDisplay
             ' archives the task.
             doneDateTime = getTime()
@@ -657,7 +657,7 @@ Public Class clsTaskReminder
             Call updatePanelVisualAppearance()
             Call updateRemainingTimeDisplay()
         End If
-        tasklist.Dispose()
+        taskDetail.Dispose()
 
     End Sub
 

@@ -104,7 +104,7 @@ Public Class clsTaskReminderList
         Dim j As Integer
         Dim secondsleft As Integer
         Dim minIndex As Integer
-        Dim isLessJ As Integer
+        Dim secondsLeftOfI As Integer
         Dim theTempObject As clsTaskReminder
 
         For j = 0 To myTaskList.tasks.Count - 1
@@ -115,11 +115,11 @@ Public Class clsTaskReminderList
 
             For i = j + 1 To myTaskList.tasks.Count - 1
 
-                isLessJ = DateDiff(DateInterval.Second, getTime(), myTaskList.tasks(i).dueDateTime)
-                If isLessJ < secondsleft Then
+                secondsLeftOfI = DateDiff(DateInterval.Second, getTime(), myTaskList.tasks(i).dueDateTime)
+                If secondsLeftOfI < secondsleft Then
 
                     minIndex = i
-                    secondsleft = isLessJ
+                    secondsleft = secondsLeftOfI
 
                 End If
             Next i

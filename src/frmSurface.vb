@@ -159,11 +159,11 @@ Public Class frmSurface
                 e.Graphics.DrawLine(myPen2, ptCoordsPOI, pathMiddle)
 
                 'TICK MARKS
-                Dim diameter As Double = 15
+                Dim tickMinutes As Double = 15
                 Dim drawOfset As Integer = 0
                 ' There is a tick every 15 minutes along the path and a label every 30. For
                 ' example, draw_TimeMin 50 gives ticks at 15, 30 and 45, with "30m" labelled.
-                For myMin As Double = diameter To activePoi(i).draw_TimeMin Step diameter
+                For myMin As Double = tickMinutes To activePoi(i).draw_TimeMin Step tickMinutes
                     ' For directions strictly between 90 and 180 degrees, the minute label is
                     ' lifted by 18 px.
                     If mapWind.Width > 90 And mapWind.Width < 180 Then
@@ -296,7 +296,7 @@ proceed:
         Dim strValue As String = InputBox("Please insert the general flow for the entire map." & vbNewLine &
                                           "Format: 27005, speed in knots." & vbNewLine &
                                           "Insert 0 to desactivate wind.", "")
-        Dim found As Boolean = False
+        Dim isInvalid As Boolean = False
 
         Try
             ' Expects "DDDSS", the direction in degrees then the speed in knots, so "27005" gives
@@ -307,16 +307,16 @@ proceed:
 
             ' The two-digit speed field limits speed to 0 to 99.
             If mapWind.Width < 0 Or mapWind.Width > 360 Then
-                found = True
+                isInvalid = True
             End If
             If mapWind.Height < 0 Or mapWind.Height > 99 Then
-                found = True
+                isInvalid = True
             End If
         Catch ex As Exception
-            found = True
+            isInvalid = True
         End Try
 
-        If found Then
+        If isInvalid Then
             ' No flow is drawn either, as the button says.
             mapWind = New Size(0, 0)
             btnMapWind.Text = "General flow"
@@ -361,7 +361,7 @@ proceed:
     ''' <summary>
     ''' The form is hidden, not closed, so it can be shown again with its state kept.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         frmMain.WindowState = FormWindowState.Normal 'windos state back to normal
         frmMain.Visible = True
         frmMain.TopLevel = True

@@ -3,7 +3,7 @@
 ''' dataString, comment and cancelled after the dialog has ended.
 ''' </summary>
 Public Class frmTaskDetail
-    Private _taskIndex As Integer
+    Private _taskType As Integer
     Private _warning As Integer = -1
     Private _title As String
     Private _subtitle As String
@@ -87,10 +87,10 @@ Public Class frmTaskDetail
     ''' newTaskType picks the settings tab and the shape of data. It must be 0 to 5; any other value
     ''' leaves no tab shown.
     ''' </summary>
-    Public Sub New(ByVal newTaskType As Integer, ByVal newTitel As String, ByVal newSubTitle As String)
+    Public Sub New(ByVal newTaskType As Integer, ByVal newTitle As String, ByVal newSubTitle As String)
         Me.New()
-        _taskIndex = newTaskType
-        _title = newTitel
+        _taskType = newTaskType
+        _title = newTitle
         _subtitle = newSubTitle
         setupFormForType()
     End Sub
@@ -100,7 +100,7 @@ Public Class frmTaskDetail
         lblTaskDescription.Text = _subtitle
         ' Removes every designer tab so that only the one for this task type is visible.
         tabTaskSettings.Controls.Clear()
-        Select Case _taskIndex
+        Select Case _taskType
             Case 0
                 tabTaskSettings.Controls.Add(tabNormal)
             Case 1
@@ -117,7 +117,7 @@ Public Class frmTaskDetail
     End Sub
 
     Private Sub btnTaskDone_Click(sender As Object, e As EventArgs) Handles btnTaskDone.Click
-        Select Case _taskIndex
+        Select Case _taskType
             Case 0
                 ReDim data(0)
                 data(0) = "-1"

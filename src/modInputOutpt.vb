@@ -278,10 +278,10 @@ Module modInputOutpt
                     If Trim(lines(i)) <> "" Then
                         Dim item As String() = Split(lines(i), firstSplitter)
 
-                        'quanemename_yellow(0),landsat_yellow(1),Id(2),time(3),location(4),level(5),type(6),validDay(7),startDateTime(8),stopDateTime(9),region(10)
+                        'north(0),south(1),Id(2),time(3),location(4),level(5),type(6),validDay(7),startDateTime(8),stopDateTime(9),region(10)
                         ' Parse the string from file
-                        Dim QueneEvent As Boolean = item(0) = "true"
-                        Dim LANDSATEvent As Boolean = item(1) = "true"
+                        Dim northEvent As Boolean = item(0) = "true"
+                        Dim southEvent As Boolean = item(1) = "true"
                         Dim stringTimeFormat As String = "yyyy-MM-dd HH:mm"
                         Dim startTime As DateTime = DateTime.ParseExact(item(8), stringTimeFormat, New System.Globalization.CultureInfo("fr-FR"))
                         Dim stopTime As DateTime = DateTime.ParseExact(item(9), stringTimeFormat, New System.Globalization.CultureInfo("fr-FR"))
@@ -300,12 +300,12 @@ Module modInputOutpt
                             ' today for the item(0) and item(1) flags, and slots 2 and 3 hold
                             ' tomorrow. An unknown level (-1) never lifts a slot above the reset
                             ' value of 0.
-                            If QueneEvent Then currentAvis(0) = Math.Max(currentAvis(0), level)
-                            If LANDSATEvent Then currentAvis(1) = Math.Max(currentAvis(1), level)
+                            If northEvent Then currentAvis(0) = Math.Max(currentAvis(0), level)
+                            If southEvent Then currentAvis(1) = Math.Max(currentAvis(1), level)
                         End If
                         If tomorrowHasEvent Then
-                            If QueneEvent Then currentAvis(2) = Math.Max(currentAvis(2), level)
-                            If LANDSATEvent Then currentAvis(3) = Math.Max(currentAvis(3), level)
+                            If northEvent Then currentAvis(2) = Math.Max(currentAvis(2), level)
+                            If southEvent Then currentAvis(3) = Math.Max(currentAvis(3), level)
                         End If
                     End If
                 Next
