@@ -265,7 +265,7 @@ Public Class clsTaskReminder
         minutesShown = inMinutesShown
         title = inTitle
         subtitle = inSubtitle
-        status = 0
+        status = task_status.task_Status_undefined
         ' The controls must exist before updatePanelVisualAppearance, because setbuttons uses
         ' add_btnDone. updateRemainingTimeDisplay then copies the computed colour onto the panels,
         ' which were created with the initial colour.
@@ -641,7 +641,7 @@ Public Class clsTaskReminder
                 ' Unknown returns the task to status 0, and the next setTaskStatus recalculates it
                 ' from the time left.
                 Case frmTaskDetail.taskStatus_enum.taskStatus_Unknown
-                    status = 0
+                    status = task_status.task_Status_undefined
             End Select
 
             If status <> oldvalue Then

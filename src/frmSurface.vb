@@ -193,11 +193,11 @@ Public Class frmSurface
             ' arrow whose right edge sits on the point.
             If mouseOverPoi = i + 1 Then
                 Dim img2 = My.Resources.arrow
-                e.Graphics.DrawEllipse(myPen, New Rectangle(ptCoordsPOI.X - 16, ptCoordsPOI.Y - 16, 32, 32))
+                e.Graphics.DrawEllipse(myPen, New Rectangle(ptCoordsPOI.X - draw_poiRadius, ptCoordsPOI.Y - draw_poiRadius, draw_poiRadius * 2, draw_poiRadius * 2))
                 e.Graphics.DrawImage(img2, ptCoordsPOI.X - img2.Width, ptCoordsPOI.Y - img2.Height \ 2, 127, 69)
             Else
 
-                e.Graphics.DrawImage(img, New Rectangle(ptCoordsPOI.X - 16, ptCoordsPOI.Y - 16, 32, 32))
+                e.Graphics.DrawImage(img, New Rectangle(ptCoordsPOI.X - draw_poiRadius, ptCoordsPOI.Y - draw_poiRadius, draw_poiRadius * 2, draw_poiRadius * 2))
                 e.Graphics.DrawString(numstring, numberfont, Brushes.White, New PointF(ptCoordsPOI.X - numberSize.Width / 2, 1 + ptCoordsPOI.Y - numberSize.Height / 2))
             End If
 

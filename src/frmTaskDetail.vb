@@ -101,27 +101,27 @@ Public Class frmTaskDetail
         ' Removes every designer tab so that only the one for this task type is visible.
         tabTaskSettings.Controls.Clear()
         Select Case _taskType
-            Case 0
+            Case clsTask.TaskTypeEnum.taskType_Normal
                 tabTaskSettings.Controls.Add(tabNormal)
-            Case 1
+            Case clsTask.TaskTypeEnum.taskType_vigilance
                 tabTaskSettings.Controls.Add(tabAvis)
-            Case 2
+            Case clsTask.TaskTypeEnum.taskType_VerifProduit
                 tabTaskSettings.Controls.Add(tabVerif)
-            Case 3
+            Case clsTask.TaskTypeEnum.taskType_GrandeChaleur
                 tabTaskSettings.Controls.Add(tabGrandeChaleur)
-            Case 4
+            Case clsTask.TaskTypeEnum.taskType_Environnement
                 tabTaskSettings.Controls.Add(tabEnvir)
-            Case 5
+            Case clsTask.TaskTypeEnum.tasktype_Bulletin
                 tabTaskSettings.Controls.Add(tabBulletin)
         End Select
     End Sub
 
     Private Sub btnTaskDone_Click(sender As Object, e As EventArgs) Handles btnTaskDone.Click
         Select Case _taskType
-            Case 0
+            Case clsTask.TaskTypeEnum.taskType_Normal
                 ReDim data(0)
                 data(0) = "-1"
-            Case 1
+            Case clsTask.TaskTypeEnum.taskType_vigilance
                 ReDim data(0)
                 data(0) = "-1"
                 ' Green is checked by default, so this is normally "0". The levels map Green..Red
@@ -130,7 +130,7 @@ Public Class frmTaskDetail
                 If radYellow.Checked Then data(0) = "1"
                 If radOrange.Checked Then data(0) = "2"
                 If radRed.Checked Then data(0) = "3"
-            Case 2
+            Case clsTask.TaskTypeEnum.taskType_VerifProduit
                 ' Six flags in a fixed order: TAF, LAF, Trend, Avis, meteoalarm, MeteoLux.
                 ReDim data(5)
                 data(0) = IIf(cbTAF.Checked, "1", "0")
@@ -139,21 +139,21 @@ Public Class frmTaskDetail
                 data(3) = CInt(IIf(cbAvis.Checked, "1", "0"))
                 data(4) = CInt(IIf(cbMeteoAlarm.Checked, "1", "0"))
                 data(5) = CInt(IIf(cbMeteoLux.Checked, "1", "0"))
-            Case 3
+            Case clsTask.TaskTypeEnum.taskType_GrandeChaleur
                 ReDim data(0)
                 If radChaleurOui.Checked Then
                     data(0) = "1"
                 Else
                     data(0) = "0"
                 End If
-            Case 4
+            Case clsTask.TaskTypeEnum.taskType_Environnement
                 ReDim data(0)
                 If radEnvirOui.Checked Then
                     data(0) = "1"
                 Else
                     data(0) = "0"
                 End If
-            Case 5
+            Case clsTask.TaskTypeEnum.tasktype_Bulletin
                 ReDim data(0)
                 ' The reviewer's initials, at most three characters. They are stored as typed,
                 ' even if empty.

@@ -28,7 +28,7 @@ Module modEMS
     ''' </summary>
     Public Sub DoStartupStuffBeforeLicence()
         SetEMSConstants()
-        MyLog = New cls_LogAndError("Workflow Manager", Nothing, False)
+        MyLog = New cls_LogAndError(ProgramName, Nothing, False)
     End Sub
 
 
@@ -39,7 +39,7 @@ Module modEMS
         If Not EXERunning() Then frmMain.Text &= " (running in IDE environment)"
 
         frmMain.notIcon.Icon = frmMain.Icon
-        frmMain.notIcon.Text = "Workflow Manager"
+        frmMain.notIcon.Text = ProgramName
         MyLog.NewEvent("Tray icon created successfully.")
 
         UpdateDateAndTime()
@@ -51,8 +51,8 @@ Module modEMS
     Public Sub UpdateLogoPicture(ByVal e As PaintEventArgs)
         ' Each text is drawn twice: gray one pixel down and right first, then in colour on top,
         ' which gives a drop shadow.
-        e.Graphics.DrawString("Workflow Manager", New Font("Tahoma", 12, FontStyle.Bold), New SolidBrush(Color.Gray), 1, 1)
-        e.Graphics.DrawString("Workflow Manager", New Font("Tahoma", 12, FontStyle.Bold), New SolidBrush(Color.Black), 0, 0)
+        e.Graphics.DrawString(ProgramName, New Font("Tahoma", 12, FontStyle.Bold), New SolidBrush(Color.Gray), 1, 1)
+        e.Graphics.DrawString(ProgramName, New Font("Tahoma", 12, FontStyle.Bold), New SolidBrush(Color.Black), 0, 0)
         e.Graphics.DrawString("Version " & Application.ProductVersion, New Font("Tahoma", 10, FontStyle.Regular), New SolidBrush(Color.Gray), 2, 17)
         e.Graphics.DrawString("Version " & Application.ProductVersion, New Font("Tahoma", 10, FontStyle.Regular), New SolidBrush(Color.Black), 1, 16)
 

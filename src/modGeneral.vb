@@ -17,7 +17,7 @@ Module modGeneral
     Public MyLog As cls_LogAndError
     Public myTaskList As clsTaskReminderList
 
-    Public ProgramNameWithVersion As String = "Workflow Manager " & Application.ProductVersion
+    Public ProgramNameWithVersion As String = ProgramName & " " & Application.ProductVersion
     Public ProgramCloseFromInside As Boolean = False
 
     Public dataFolder As String = Application.StartupPath & "\data"
@@ -161,7 +161,7 @@ Module modGeneral
     End Sub
 
     Public Sub ExitApplication()
-        If MsgBox("Do you really want to exit ?", MsgBoxStyle.YesNo, "Workflow Manager") = MsgBoxResult.Yes Then
+        If MsgBox("Do you really want to exit ?", MsgBoxStyle.YesNo, ProgramName) = MsgBoxResult.Yes Then
             ProgramCloseFromInside = True
             MyLog.NewEvent("User terminated the program.")
             PrepareProgramForShutdown()
