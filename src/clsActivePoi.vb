@@ -537,7 +537,6 @@ Public Class clsActivePoi
 	Sub updateTimers()
 		'find last contact
 		Dim time_min As Integer = Me.ref_Poi.getMinutesLeft()
-		Dim time_h As Integer = Me.ref_Poi.getMinutesLeft() \ 60
 		Dim time_str As String = ""
 
 		' Below 120 the count is shown in minutes, below 2880 in hours, and otherwise in days.

@@ -62,11 +62,7 @@ Public Class clsCity
     End Function
 
     Function getListString() As String
-        Dim temp As String
-
-        temp = Me.name & " (lat: " & Me.latitude & ", lon: " & Me.longitude & ")"
-
-        Return(temp)
+        Return Me.name & " (lat: " & Me.latitude & ", lon: " & Me.longitude & ")"
     End Function
 
     Public Overrides Function ToString() As String

@@ -57,7 +57,7 @@ Public Class clsPoi
     Public Function loadfromXMLnode(node As Xml.XmlNode) As Boolean
         Try
             Dim childnode As Xml.XmlNode
-            Dim i, A As Integer
+            Dim A As Integer
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
                     Case "name" : name = node.Attributes(A).InnerText

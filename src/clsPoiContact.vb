@@ -43,8 +43,8 @@ Public Class clsPoiContact
     '''LoadfromXmlNode
     Public Function loadfromXMLnode(node As Xml.XmlNode) As Boolean
         Try
-            Dim item, item2, item3 As Xml.XmlNode
-            Dim i, A As Integer
+            Dim item, item2 As Xml.XmlNode
+            Dim A As Integer
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
                     Case "name" : name = node.Attributes(A).InnerText

@@ -31,7 +31,7 @@ Public Class clsPoiContactEvent
     Public Function loadfromXMLnode(node As Xml.XmlNode) As Boolean
         Try
             Dim item As Xml.XmlNode
-            Dim i, A As Integer
+            Dim A As Integer
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
                     ' Read day first with the French rules whatever the machine's culture;

@@ -48,7 +48,7 @@ Public Class clsPoiList
     Public Function loadfromXMLnode(node As Xml.XmlNode) As Boolean
         Try
             Dim item As Xml.XmlNode
-            Dim i, A As Integer
+            Dim A As Integer
             For A = 0 To node.Attributes.Count - 1
                 Select Case node.Attributes(A).Name
                     ' poilist carries no attributes; any attribute found is only logged.

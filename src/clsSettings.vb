@@ -73,10 +73,7 @@ Public Class clsSettings
     ' Initializing from an XML Node
     Sub New(ByVal node As XmlNode)
         Me.New()
-        Dim xmlOK As Boolean
-
-        xmlOK = loadfromXMLnode(node)
-        If (Not xmlOK) Then
+        If Not loadfromXMLnode(node) Then
             ' On failure, the attributes read before the error keep their values and the rest keep
             ' their defaults.
             MyLog.NewError("Error reading from xml node.")
@@ -87,10 +84,7 @@ Public Class clsSettings
     ' Initializing from a saved XML file
     Sub New(ByVal fileName As String)
         Me.New()
-        Dim xmlOK As Boolean
-
-        xmlOK = Me.loadFromXmlFile(fileName)
-        If (Not xmlOK) Then
+        If Not Me.loadFromXmlFile(fileName) Then
             MyLog.NewError("Error reading from settings file: " + fileName)
             Me.hasError = True
         End If
@@ -137,7 +131,7 @@ Public Class clsSettings
                     Case ("displaypoiradiusstepkm")
                         Me.displayPoiRadiusStepKm = CInt(node.Attributes(i).InnerText)
                     Case ("lucamapsinput")
-                        Me.lucaMapsInput = CStr(node.Attributes(i).InnerText)
+                        Me.lucaMapsInput = node.Attributes(i).InnerText
                     Case Else
                         MyLog.NewError("clssettings.loadfromXMLnode: Invalid attribute name found:" + node.Attributes(i).Name)
                 End Select

@@ -77,7 +77,7 @@ Public Class clsTask
     ''' start date or "-", end date, name, explications.
     ''' </summary>
     Private Function readFromString(inString As String)
-        Dim outArray() As String, outString As String 'ATTENTION LES COULEURS CHANGENT LA STRING
+        Dim outArray() As String 'ATTENTION LES COULEURS CHANGENT LA STRING
         Try
             outArray = Split(inString, ";")
             ' Upper bound 10 means 11 fields, so a line with 10 or 12 fields is rejected.

@@ -27,11 +27,8 @@ Public Class frmContactCall
     Private Sub fillContactList()
         contactIndex = New List(Of Integer)
         lbContactCall.Items.Clear()
-        Dim name As String
         For i = 0 To refPoi.contacts.Count - 1 Step 1
-            name = ""
-            name = refPoi.contacts(i).name
-            lbContactCall.Items.Add(name)
+            lbContactCall.Items.Add(refPoi.contacts(i).name)
             contactIndex.Add(i)
         Next
         If lbContactCall.Items.Count > 0 Then
@@ -49,9 +46,9 @@ Public Class frmContactCall
     End Sub
     Private Sub addContactCallToList(ByRef ca As clsPoiContactEvent, ByVal active As Boolean)
         With ca
-            Dim ageS, cTm, cCmt, ageM As String
-            ' Age in whole minutes, held as text and converted back for the comparisons below.
-            ageM = DateDiff(DateInterval.Minute, .contactDate, getTime())
+            Dim ageS, cTm, cCmt As String
+            ' Age in whole minutes.
+            Dim ageM As Long = DateDiff(DateInterval.Minute, .contactDate, getTime())
             cTm = .contactDate.ToString("dd.MM.yyyy HH:mm")
             ageS = ""
             ' Example: 90 minutes shows "1h 30m", 1500 shows "1d 1h", and beyond 14400 (ten days)
@@ -59,11 +56,11 @@ Public Class frmContactCall
             If ageM <= 60 Then
                 ageS = ageS & "(" & ageM & " m ago): "
             ElseIf ageM <= 24 * 60 Then
-                ageS = ageS & "(" & CLng(ageM) \ 60 & "h " & ageM Mod 60 & "m ago): "
+                ageS = ageS & "(" & ageM \ 60 & "h " & ageM Mod 60 & "m ago): "
             ElseIf ageM <= 24 * 60 * 10 Then
-                ageS = ageS & "(" & CLng(ageM) \ (24 * 60) & "d " & CLng(ageM Mod 1440) \ 60 & "h ago): "
+                ageS = ageS & "(" & ageM \ (24 * 60) & "d " & (ageM Mod 1440) \ 60 & "h ago): "
             Else
-                ageS = ageS & "(" & CLng(ageM) \ (24 * 60) & "d ago): "
+                ageS = ageS & "(" & ageM \ (24 * 60) & "d ago): "
             End If
             cCmt = .comment
             If cCmt = "" Then cCmt = "<no comment entered>"
@@ -102,7 +99,6 @@ Public Class frmContactCall
 
             lbContactCall.SelectedIndex = -1
             tbContactCallDescription.Text = ""
-            index = -1
         End If
         Me.Hide()
     End Sub

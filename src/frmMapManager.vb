@@ -198,8 +198,7 @@ Public Class frmMapManager
         ' A cancelled dialog leaves FileName empty, so the file check fails and tbFileName is left
         ' unchanged.
         If IO.File.Exists(myFile) = True Then
-            Dim tmp As String = Path.GetFileName(myFile)
-            tbFileName.Text = tmp
+            tbFileName.Text = Path.GetFileName(myFile)
         End If
 
     End Sub

@@ -134,11 +134,11 @@ Public Class frmTaskDetail
                 ' Six flags in a fixed order: TAF, LAF, Trend, Avis, meteoalarm, MeteoLux.
                 ReDim data(5)
                 data(0) = IIf(cbTAF.Checked, "1", "0")
-                data(1) = CInt(IIf(cbLAF.Checked, "1", "0"))
-                data(2) = CInt(IIf(cbTrend.Checked, "1", "0"))
-                data(3) = CInt(IIf(cbAvis.Checked, "1", "0"))
-                data(4) = CInt(IIf(cbMeteoAlarm.Checked, "1", "0"))
-                data(5) = CInt(IIf(cbMeteoLux.Checked, "1", "0"))
+                data(1) = IIf(cbLAF.Checked, "1", "0")
+                data(2) = IIf(cbTrend.Checked, "1", "0")
+                data(3) = IIf(cbAvis.Checked, "1", "0")
+                data(4) = IIf(cbMeteoAlarm.Checked, "1", "0")
+                data(5) = IIf(cbMeteoLux.Checked, "1", "0")
             Case clsTask.TaskTypeEnum.taskType_GrandeChaleur
                 ReDim data(0)
                 If radChaleurOui.Checked Then

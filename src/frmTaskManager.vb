@@ -224,7 +224,7 @@ Public Class frmTaskManager
         If tas.hasError = False Then
             myTasks.Add(tas)
             ' Appending to both lists keeps their indexes aligned.
-            lbTasks.Items.Add((tas.listString))
+            lbTasks.Items.Add(tas.listString)
         End If
     End Sub
 
@@ -234,7 +234,7 @@ Public Class frmTaskManager
         Dim tas As clsTask = getTaskFromForm(selTaskIndex)
         If tas.hasError = False Then
             myTasks(selTaskIndex) = New clsTask(tas)
-            lbTasks.Items(selTaskIndex) = (tas.listString)
+            lbTasks.Items(selTaskIndex) = tas.listString
         End If
     End Sub
 

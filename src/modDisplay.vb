@@ -319,7 +319,6 @@ Module modDisplay
     ''' minutes branch.
     ''' </summary>
     Public Function getSimpleTimeDisplay(minuteCount As Integer) As String
-        Dim displayString As String = ""
         If minuteCount < 60 Then
             Return minuteCount & " m"
         ElseIf minuteCount < 24 * 60 Then
@@ -338,7 +337,6 @@ Module modDisplay
     ''' dropped.
     ''' </summary>
     Public Function getTimeDisplay(minuteCount As Integer) As String
-        Dim displayString As String = ""
         If minuteCount < 60 Then
             Return minuteCount & " minutes"
         ElseIf minuteCount < 24 * 60 Then

@@ -216,7 +216,7 @@ Module modGeneral
                         If myTasks(a).position Like position Then
 
                             Dim taskDate As Date = startDate.AddDays(i)
-                            Dim taskTime As Date = CDate(CStr(CDate(taskDate.ToString("dd.MM.yyyy"))) & " " & myTasks(a).times(b))
+                            Dim taskTime As Date = CDate(taskDate.ToString("dd.MM.yyyy") & " " & myTasks(a).times(b))
                             ' The UTC shift is fixed at +1 h, or +2 h when the unshifted time
                             ' falls in local daylight saving time.
                             If myTasks(a).utc Then
@@ -281,8 +281,6 @@ Module modGeneral
             ' Only the first line of the file is kept, and a line already in triggers is not added
             ' again. Errors are logged and return False.
             Dim myFile As StreamReader = File.OpenText(fileName)
-            Dim myText As String = Nothing
-            Dim titleText As String = ""
             Dim tLine As String = myFile.ReadLine
 
             If Not triggers.Contains(tLine) Then triggers.Add(tLine)

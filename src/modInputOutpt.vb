@@ -254,10 +254,8 @@ Module modInputOutpt
         ' Levels are cleared first, so a missing or unreadable file leaves all four at 0.
         resetAvis()
         'get lower time
-        Dim todayAll As DateTime = getTime()
-        Dim today As DateTime = todayAll.Date
-        todayAll = getTime()
-        Dim tomorrow As DateTime = (todayAll.AddDays(1)).Date
+        Dim today As DateTime = getTime().Date
+        Dim tomorrow As DateTime = today.AddDays(1)
         If IO.File.Exists(triggerAvisFile) Then
             Dim s As String = doSafeReadAllTextFromFile(triggerAvisFile, 10)
             ' "<failed>" is the marker returned by doSafeReadAllTextFromFile when every read
