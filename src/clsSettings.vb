@@ -115,7 +115,7 @@ Public Class clsSettings
 
     Public Function loadfromXMLnode(ByVal node As XmlNode) As Boolean
         Try
-            Dim attr As XmlNode
+            Dim child As XmlNode
             Dim i As Integer
 
             ' Matching is case-sensitive. An unknown or differently cased attribute is only
@@ -138,12 +138,12 @@ Public Class clsSettings
             Next
 
             ' reading from child nodes
-            For Each attr In node.ChildNodes
+            For Each child In node.ChildNodes
                 ' No child elements are expected, so every child node, including text, is logged
                 ' as invalid without failing the load.
-                Select Case attr.Name
+                Select Case child.Name
                     Case Else
-                        MyLog.NewError("clssettings.loadfromXMLnode: Invalid child node name found:" + attr.Name)
+                        MyLog.NewError("clssettings.loadfromXMLnode: Invalid child node name found:" + child.Name)
                 End Select
             Next
 

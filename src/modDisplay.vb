@@ -143,8 +143,8 @@ Module modDisplay
             Return
         End If
         Dim taskindexNum As Integer
-        Dim myTask As Button = sender
-        taskindexNum = Mid(myTask.Name, 10)
+        Dim clickedButton As Button = sender
+        taskindexNum = Mid(clickedButton.Name, 10)
 
         Dim newFrm As New frmExtraTask(taskindexNum, loggedAgentStr)
         newFrm.ShowDialog()

@@ -47,7 +47,7 @@ Module modInputOutpt
     Public Function readTasks(ByVal filename As String) As Boolean
         myTasks = New List(Of clsTask)
         '************************************
-        'Read TaskManager tasks from FLML file
+        'Read TaskManager tasks from the text file
         '************************************
 
         Try
